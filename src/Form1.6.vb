@@ -1,0 +1,252 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox34 As System.Windows.Forms.CheckBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents CheckBox49 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox58 As System.Windows.Forms.CheckBox
+
+    Dim haze
+    Dim ColorPravila
+
+    Public Sub SaveIniKontroler()
+        Dim fereq, tet, ff As Object, kk, a, xxx, xxxxx As Object
+        ' Both paths come from TextBox7 with its last four characters cut off, so "game.exe"
+        ' becomes "game.ini" and "game.xxx". Text shorter than four characters makes Mid fail.
+        Dim kilfile = Mid(Me.TextBox7.Text, 1, Len(Me.TextBox7.Text) - 4) & ".ini"
+        Dim kilfile2 = Mid(Me.TextBox7.Text, 1, Len(Me.TextBox7.Text) - 4) & ".xxx"
+        ' The new settings are written to a separate file, and the original is replaced only after
+        ' both files are closed.
+        FileOpen(2, kilfile2, OpenMode.Output)
+        FileOpen(1, kilfile, OpenMode.Input)
+
+        Do While Not EOF(1)
+            fereq = LineInput(1)
+            ' The match ignores case and finds the key anywhere in the line, not only at its
+            ' start.
+            If InStr(LCase(fereq), LCase("ServerRules=")) <> 0 Then
+                fereq = "ServerRules=" + ColorPravila + ServerRules
+            End If
+            If InStr(LCase(fereq), LCase("InitialMoney=")) <> 0 Then
+                fereq = "InitialMoney=" & LTrim(Str(InitialMoney))
+            End If
+            If InStr(LCase(fereq), LCase("FreezeTime=")) <> 0 Then
+                fereq = "FreezeTime=" & LTrim(Str(FreezeTime))
+            End If
+            If InStr(LCase(fereq), LCase("DisableRename=")) <> 0 Then
+                fereq = "DisableRename=" & LTrim(Str(DisableRename))
+            End If
+            If InStr(LCase(fereq), LCase("AutoCheckEnable=")) <> 0 Then
+                fereq = "AutoCheckEnable=" & LTrim(Str(AutoCheckEnable))
+            End If
+            If InStr(LCase(fereq), LCase("HighlightClients=")) <> 0 Then
+                fereq = "HighlightClients=" & LTrim(Str(HighlightClients))
+            End If
+            If InStr(LCase(fereq), LCase("ForceAntiCheat=")) <> 0 Then
+                fereq = "ForceAntiCheat=" & LTrim(Str(ForceAntiCheat))
+            End If
+            If InStr(LCase(fereq), LCase("ActivateRules=")) <> 0 Then
+                fereq = "ActivateRules=" & LTrim(Str(ActivateRules))
+            End If
+            If InStr(LCase(fereq), LCase("StrongSync=")) <> 0 Then
+                fereq = "StrongSync=" & LTrim(Str(StrongSync))
+            End If
+            If InStr(LCase(fereq), LCase("DenyObject=")) <> 0 Then
+                ' Drops the first and last characters, so "[a,b]" is written as "a,b". DenyObject
+                ' needs at least two characters.
+                fereq = "DenyObject=" & Mid(DenyObject, 2, Len(DenyObject) - 2)
+            End If
+            If InStr(LCase(fereq), LCase("SetTimeBan=")) <> 0 Then
+                tet = ""
+                ' Joins fultime(1) to fultime(haze) with slashes, so 60 and 120 give "60/120".
+                ' Index 0 is not used.
+                For ff = 1 To haze
+                    tet = tet + LTrim(Str(fultime(ff))) + "/"
+
+                Next
+                If Len(tet) > 0 Then
+                    tet = Mid(tet, 1, Len(tet) - 1)
+                End If
+                ' With haze at zero nothing is collected, and the default list is written instead.
+                If tet = "" Then
+                    tet = "60/120/1440"
+                End If
+                fereq = "SetTimeBan=" + tet
+            End If
+            If Me.CheckBox58.Checked = True Then
+                ' The whole map list is written in place of the MapItem1= line, one entry for each
+                ' row of MapControler from 1 to mapip. If the file has no MapItem1= line, no map
+                ' is written at all.
+                If InStr(LCase(fereq), LCase("MapItem1=")) <> 0 Then
+                    For kk = 1 To (mapip)
+                        a = "MapItem" + LTrim(RTrim(Str(kk))) + "=" + MapControler(kk, 0) + "/" + MapControler(kk, 1) + " 1.0"
+                        PrintLine(2, a)
+                    Next
+                End If
+                ' Every existing MapItem line, the first one included, is skipped so old entries
+                ' don't stay next to the new list.
+                If InStr(LCase(fereq), LCase("MapItem")) <> 0 Then
+                    GoTo mamade
+                End If
+            End If
+
+            ' Kick reasons are always rewritten, numbered from 1 in ListBox3 order. An empty list
+            ' removes all of them.
+            If InStr(LCase(fereq), LCase("KickReason1=")) <> 0 Then
+                For xxxxx = 0 To Me.ListBox3.Items.Count - 1
+                    xxx = "KickReason" + LTrim(Str(xxxxx + 1)) + "=" + Me.ListBox3.Items(xxxxx)
+                    PrintLine(2, xxx)
+                Next
+            End If
+            ' Old KickReason lines are skipped. Both labels lead past the PrintLine.
+            If InStr(LCase(fereq), LCase("KickReason")) <> 0 Then
+                GoTo mimo
+            End If
+
+            PrintLine(2, fereq)
+mimo:
+mamade:
+        Loop
+        ' Both files have to be closed before Kill and Rename, which fail on an open file.
+        FileClose(1)
+        FileClose(2)
+        Kill(kilfile)
+        Rename(kilfile2, kilfile)
+
+
+    End Sub
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        If My.Computer.FileSystem.DirectoryExists(Me.TextBox6.Text) Then
+        Dim s
+        Dim a
+        Dim zz As String
+            s = MsgBox("Вы точно хотите удалить все из папки " & Me.TextBox6.Text, MsgBoxStyle.YesNo)
+            'на ошибку не обращать внимания
+            On Error Resume Next
+            If s = MsgBoxResult.Yes Then
+                'закрываем форму фуллскрин
+                Form2.Dispose()
+                'проходим по всем файлам с расширением *ltx и удаляем их
+                a = Me.TextBox6.Text
+                ' проверяем существует ли папка (directoryexist)
+                If My.Computer.FileSystem.DirectoryExists(a) Then
+                    If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx").Count > 1 Then
+                        For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx")
+                            My.Computer.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        Next
+                    End If
+                    If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg").Count > 1 Then
+                        'если отмечено то переносим в другую папку
+                        If Me.CheckBox49.Checked = False Then
+                            For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg")
+                                My.Computer.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                                'либо удаляем
+                            Next
+                        Else
+                            Dim jj
+                            Dim aaa = Me.TextBox22.Text & "\screenshotsAll"
+                            Dim c = Me.TextBox22.Text & "\screenshotsAll\" & Date.Today
+                            'проверяем существует ли папка (directoryexist)
+                            If Not My.Computer.FileSystem.DirectoryExists(aaa) Then
+                                My.Computer.FileSystem.CreateDirectory(aaa)
+                                If Not My.Computer.FileSystem.DirectoryExists(c) Then
+                                    My.Computer.FileSystem.CreateDirectory(c)
+                                End If
+                            Else
+                                If Not My.Computer.FileSystem.DirectoryExists(c) Then
+                                    My.Computer.FileSystem.CreateDirectory(c)
+                                End If
+
+                            End If
+
+                            ' Screenshots from subfolders all land in the one day folder. MoveFile
+                            ' overwrites, so of two screenshots with the same name only the last
+                            ' one moved is kept.
+                            For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg")
+                                jj = c & "\" & My.Computer.FileSystem.GetName(zz)
+                                My.Computer.FileSystem.MoveFile(zz, jj, True)
+                            Next zz
+                        End If
+                    End If
+                Else
+                End If
+            Else
+            End If
+        End If
+    End Sub
+
+    '-------------------------------------------
+    Private Sub CheckBox34_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox34.CheckedChanged
+        'включение авто слайдшоу
+        If Me.CheckBox34.Checked = True Then
+            If My.Computer.FileSystem.DirectoryExists(Me.TextBox6.Text) = False Then
+                ' Unchecking here raises CheckedChanged again and runs the Else branch, which
+                ' stops the timer and hides Form2.
+                Me.CheckBox34.Checked = False
+            Else
+                Dim AA = My.Computer.FileSystem.GetFiles(Me.TextBox6.Text, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg").Count
+                If AA < 1 Then
+                    Me.CheckBox34.Checked = False
+                Else
+                    ' Both counters are reset so the slideshow starts from the first image.
+                    Greek = 0
+                    Pitter = 0
+                    Form2.Enabled = True
+                    Timer1.Enabled = True
+                    Form2.Visible = True
+                    LoadSkreen()
+                End If
+            End If
+        Else
+            Greek = 0
+            Me.ListBox1.Items.Clear()
+            Timer1.Enabled = False
+            Form2.Visible = False
+            Form2.Enabled = False
+        End If
+    End Sub
+    Private Sub CheckBox33_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox33.CheckedChanged
+        If Me.CheckBox34.Checked = True Then
+            Form2.picLoad()
+        End If
+
+    End Sub
+    Sub LoadSkreen()
+
+        ' проверяем существует ли папка (directoryexist)
+        If My.Computer.FileSystem.DirectoryExists(Me.TextBox6.Text) = False Then
+        Else
+
+            Call listFileStart()
+
+            If Me.ListBox1.Items.Count < 1 Then Exit Sub
+
+            ' Pitter wraps around: with five files, 5 becomes 0 and -1 becomes 4.
+            If Pitter > Me.ListBox1.Items.Count - 1 Then Pitter = 0
+            If Pitter < 0 Then Pitter = Me.ListBox1.Items.Count - 1
+
+            ' The list entry is joined to the folder path with a backslash.
+            ListImage = Me.TextBox6.Text + "\" + Me.ListBox1.Items(Pitter)
+
+            Me.TextBox13.Text = ListImage
+
+            Me.ListBox1.SelectedIndex = Pitter
+
+
+            Form2.picLoad()
+
+        End If
+
+    End Sub
+
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+        ' The tick only refreshes the file list and does not change Pitter.
+        Call listFileStart()   'обновляем список файлов в папке
+
+    End Sub
+
+
+End Class
