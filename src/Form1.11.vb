@@ -529,10 +529,10 @@ Partial Public Class Form1
 
         Dim mX = Me.Left + (Me.Width / 2), mY = Me.Top + (Me.Height / 2)
 
-        Form3.Left = Me.Left + 30
-        Form3.Top = Me.Top + 100
+        Global.WindowsApplication6.My.MyProject.Forms.Form3.Left = Me.Left + 30
+        Global.WindowsApplication6.My.MyProject.Forms.Form3.Top = Me.Top + 100
 
-        Form3.Visible = True
+        Global.WindowsApplication6.My.MyProject.Forms.Form3.Visible = True
     End Sub
 
 End Class

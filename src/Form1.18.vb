@@ -141,12 +141,12 @@ Partial Public Class Form1
                     ' carriage return ending its value must fall within them.
                     desc$ = LCase(InputString((12), 255))
                     Mymp$ = Mid(desc$, InStr(desc$, "level_name = ") + 13, Len(desc$))
-                    dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr$(13)) - 1)
+                    dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
                     If dir$ = "" Then dir$ = a
                 Case "ver"
                     desc$ = LCase(InputString((12), 255))
                     Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
-                    dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr$(13)) - 1)
+                    dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
                     If dir$ = "" Then dir$ = "1.0"
             End Select
             FileClose(12)
@@ -163,7 +163,7 @@ Partial Public Class Form1
                     Case "ver"
                         desc$ = LCase(InputString((12), 255))
                         Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
-                        dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr$(13)) - 1)
+                        dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
                         If dir$ = "" Then dir$ = "1.0"
                 End Select
                 FileClose(12)

@@ -74,7 +74,7 @@ Partial Public Class Form1
         hname = "hname=Belravia+1000000"
         battleye = "battleye=1/"
         ' Maps must be loaded before the default map can be selected from the list.
-        MapsLoad()
+        MpRefresh()
         ComboBox1.SelectedItem = map
         maxplayers = "maxplayers=18"
         ' The caption repeats the maxplayers default and must be kept in step with it.
@@ -302,5 +302,59 @@ Partial Public Class Form1
 
         bat()
 
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        If CheckBox2.Checked = True Then battleye = "battleye=1/" Else battleye = "battleye=0/"
+        bat()
+    End Sub
+
+    Private Sub CheckBox3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox3.CheckedChanged
+        If CheckBox3.Checked = True Then internetserv = "public=1" Else internetserv = "public=0"
+        bat()
+    End Sub
+
+    Private Sub TextBox2_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox2.TextChanged
+        hname = "hname=" + TextBox2.Text
+        bat()
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        ' Clearing the list deselects it; the chosen map stays.
+        If ComboBox1.SelectedIndex < 0 Then Exit Sub
+        map = ComboBox1.SelectedItem
+        bat()
+    End Sub
+
+    Private Sub TrackBar1_Scroll(sender As System.Object, e As System.EventArgs) Handles TrackBar1.Scroll
+        GroupBox5.Text = "Количество игроков " + LTrim(Str(TrackBar1.Value))
+        maxplayers = "maxplayers=" + LTrim(Str(TrackBar1.Value))
+        bat()
+    End Sub
+
+    Private Sub TrackBar3_Scroll(sender As System.Object, e As System.EventArgs) Handles TrackBar3.Scroll
+        GroupBox2.Text = "Время суток. Изменение*" + LTrim(Str(TrackBar3.Value))
+        etimef = "etimef=" + LTrim(Str(TrackBar3.Value)) + ".0"
+        bat()
+    End Sub
+
+    Private Sub NumericUpDown1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown1.ValueChanged, NumericUpDown2.ValueChanged
+        ' Minutes always take two digits, as LoadNastroiki writes them: 9 and 5 give "estime=9:05".
+        Dim b = LTrim(Str(NumericUpDown2.Value))
+        If Len(b) = 1 Then b = "0" + b
+        timemap = "estime=" + LTrim(Str(NumericUpDown1.Value)) + ":" + b
+        bat()
+    End Sub
+
+    Private Sub NumericUpDown11_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown11.ValueChanged
+        ' The control holds minutes and the line seconds.
+        warmup = "warmup=" + LTrim(Str(NumericUpDown11.Value * 60))
+        bat()
+    End Sub
+
+    Private Sub NumericUpDown12_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown12.ValueChanged
+        ' At 0 the key is left out, as when the line has none.
+        If NumericUpDown12.Value > 0 Then dmgblock = "dmgblock=" + LTrim(Str(NumericUpDown12.Value)) Else dmgblock = ""
+        bat()
     End Sub
 End Class

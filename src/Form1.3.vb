@@ -8,6 +8,48 @@ Partial Public Class Form1
         ' All seven checkboxes pass -1, so Golosovanie is never told which box changed.
         Golosovanie(-1)
     End Sub
+    ''' <summary>
+    ''' CheckBox13..19 are the bits 1, 2, 4, ..., 64 of vote=. With n >= 0 the boxes are set from n;
+    ''' with -1 the value is summed from the boxes. Voting settings are usable only while voting is on.
+    ''' </summary>
+    Sub Golosovanie(ByVal n)
+        Static busy
+        If busy = 1 Then Exit Sub
+        busy = 1
+        n = BoxBits({CheckBox13, CheckBox14, CheckBox15, CheckBox16, CheckBox17, CheckBox18, CheckBox19}, n)
+        busy = 0
+        vote = "vote=" + LTrim(Str(n))
+        GroupBox21.Enabled = n <> 0
+        bat()
+    End Sub
+    ''' <summary>
+    ''' CheckBox7..11 are the bits 1, 2, 4, 8, 16 of spectrmds=. With n >= 0 the boxes are set from
+    ''' n; the value counts only boxes that are checked and enabled (CheckBox11 is off in dm).
+    ''' </summary>
+    Sub RezimNabludatelay(ByVal n)
+        Static busy
+        If busy = 1 Then Exit Sub
+        busy = 1
+        n = BoxBits({CheckBox7, CheckBox8, CheckBox9, CheckBox10, CheckBox11}, n)
+        busy = 0
+        spectrmds = "spectrmds=" + LTrim(Str(n))
+        bat()
+    End Sub
+    ''' <summary>
+    ''' Box i stands for bit 2^i. With n >= 0 the boxes are set from n first; the result sums the
+    ''' boxes that are checked and enabled.
+    ''' </summary>
+    Function BoxBits(ByVal boxes() As CheckBox, ByVal n As Object) As Object
+        Dim sum = 0
+        For i = 0 To boxes.Length - 1
+            If n >= 0 Then boxes(i).Checked = (n And 2 ^ i) <> 0
+            If boxes(i).Checked And boxes(i).Enabled Then sum = sum + 2 ^ i
+        Next
+        Return sum
+    End Function
+    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged, CheckBox8.CheckedChanged, CheckBox9.CheckedChanged, CheckBox10.CheckedChanged, CheckBox11.CheckedChanged
+        RezimNabludatelay(-1)
+    End Sub
     Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
         Golosovanie(-1)
     End Sub
@@ -100,6 +142,23 @@ Partial Public Class Form1
             psw = ""
         End If
         bat()
+    End Sub
+    ''' <summary>
+    ''' all_server_settings.ltx keys, like CheckBox20..23: through statusworld while no server runs,
+    ''' else as a console command. CheckBox6 also enables the anomaly length.
+    ''' </summary>
+    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged, CheckBox5.CheckedChanged, CheckBox6.CheckedChanged
+        Dim key = "sv_dmgblockindicator "
+        If sender Is CheckBox5 Then key = "sv_pda_hunt "
+        If sender Is CheckBox6 Then key = "sv_anomalies_enabled " : GroupBox7.Enabled = CheckBox6.Checked
+        If sender.Checked Then statusrezult = "1" Else statusrezult = "0"
+        If ProcessUser = 0 Then statusworld(key, True) Else CommandServ = key + statusrezult : VervUpr()
+    End Sub
+    Private Sub TrackBar4_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar4.Scroll
+        If TrackBar4.Value > 0 Then GroupBox7.Text = "Аномалии " + LTrim(Str(TrackBar4.Value)) + " мин"
+        If TrackBar4.Value = 0 Then GroupBox7.Text = "Аномалии постоянные"
+        statusrezult = LTrim(Str(TrackBar4.Value))
+        If ProcessUser = 0 Then statusworld("sv_anomalies_length ", True) Else CommandServ = "sv_anomalies_length " + statusrezult : VervUpr()
     End Sub
     ''' <summary>
     ''' These four checkboxes have the same shape. With ProcessUser at 0, statusrezult is set before
@@ -323,14 +382,15 @@ Partial Public Class Form1
                     ' screenshots path.
                     If InStr(LCase(LineOfFsGameLtx), LCase("$app_data_root$=true|false|")) <> 0 Then
                         ' "Screenshots" is appended with no separator, so the path is only well
-                        ' formed when the root in fsgame.ltx ends with a backslash.
+                        ' formed when the root in fsgame.ltx ends with a backslash. Dropping 12
+                        ' characters ("\Screenshots") leaves the root: "C:\Game\" gives "C:\Game".
                         TextBox6.Text = Mid(LineOfFsGameLtx, Len("$app_data_root$=true|false|") + 1, Len(LineOfFsGameLtx)) + "Screenshots"
-                        TextBox22.Text = Mid(TextBox6.Text, 1, Len(TextBox6.Text) - 13)
+                        TextBox22.Text = Mid(TextBox6.Text, 1, Len(TextBox6.Text) - 12)
                     End If
                 Loop
                 If My.Computer.FileSystem.DirectoryExists(TextBox6.Text) = False Then My.Computer.FileSystem.CreateDirectory(TextBox6.Text)
                 FileClose(9)
-                TextBox22.Text = Mid(TextBox6.Text, 1, Len(TextBox6.Text) - 13)
+                TextBox22.Text = Mid(TextBox6.Text, 1, Len(TextBox6.Text) - 12)
             End If
             My.Settings.Save()
             NastPoUmolchaniu()
@@ -365,6 +425,7 @@ Partial Public Class Form1
         Dim found, filepath, filename, maps, i
         found = My.Computer.FileSystem.GetFiles(TextBox9.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.*").Count
         ComboBox1.Items.Clear()
+        Form5.ListBox1.Items.Clear()
         For i = 0 To found - 1
             filepath = My.Computer.FileSystem.GetFiles(TextBox9.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.*").Item(i)
             filename = My.Computer.FileSystem.GetName(filepath)

@@ -47,6 +47,11 @@ Partial Public Class Form1
     Dim ForceAntiCheat
     Dim ActivateRules
     Dim StrongSync
+    Dim sound, battleye, internetserv, hname, timemap, etimef, maxplayers, warmup, fraglimit, timelimit
+    Dim vote, psw, spectrmds, dmgblock, frcrspwn, actret, anum, Started, KeyPaste
+    Dim bell, gbell, cpuval, Gcpuval
+    Dim cpuflag1, cpuflag2, cpuflag3, cpuflag4, cpuflag5, cpuflag6, cpuflag7, cpuflag8
+    Dim gcpuflag1, gcpuflag2, gcpuflag3, gcpuflag4, gcpuflag5, gcpuflag6, gcpuflag7, gcpuflag8
 
 
     Public Sub loadTimMatch(ByVal a)
@@ -131,6 +136,16 @@ Partial Public Class Form1
             NumericUpDown3.Enabled = False
             serv2 = "ah"
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Re-keys the respawn setting for the checked mode, by UpdateRespawn's rule: frcrspwn= for tdm
+    ''' and dm (where -1 counts as 0), reinf= for cta and ah. An empty setting stays out of the line.
+    ''' </summary>
+    Sub aHcAgdm()
+        If frcrspwn = "" Then Exit Sub
+        If RadioButton1.Checked Or RadioButton2.Checked Then frcrspwn = "frcrspwn=" + LTrim(Str(IIf(TrackBar6.Value < 0, 0, TrackBar6.Value)))
+        If RadioButton3.Checked Or RadioButton4.Checked Then frcrspwn = "reinf=" + LTrim(Str(TrackBar6.Value))
     End Sub
 
     'загрузка настроек мачи из файла начало
