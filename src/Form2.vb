@@ -40,8 +40,7 @@ picLoad()
         Form1.CheckBox34.Checked = False
         Form1.Timer1.Enabled = False
         Form1.ListBox1.Items.Clear()
-        ' Image.FromFile keeps the file locked until the image is disposed, so this releases the
-        ' last file shown.
+        ' This releases the last picture shown.
         If PictureBox1.BackgroundImage IsNot Nothing Then PictureBox1.BackgroundImage.Dispose()
         Me.Visible = False
         Me.Enabled = False
@@ -96,7 +95,8 @@ picLoad()
         End If
 
 
-        Dim img = Image.FromFile(Form1.ListImage)
+        ' Read through the file system, which also takes the backslash paths built from TextBox6.
+        Dim img = Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes(Form1.ListImage)))
         PictureBox1.BackgroundImage = img
     End Sub
 

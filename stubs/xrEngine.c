@@ -1,0 +1,26 @@
+/* Stand-in for the game's engine: both the dedicated server (bin/dedicated\xrEngine.exe) and the
+ * game client (bin\xrEngine.exe) that the admin tool starts, finds and stops. It is no game: it
+ * writes its command line to a log beside itself (its own file name + ".log") and runs until it
+ * is stopped. make-game.sh builds it. */
+#include <limits.h>
+#include <stdio.h>
+#include <string.h>
+#include <unistd.h>
+
+int main(int argc, char **argv)
+{
+    char path[PATH_MAX + 8];
+    ssize_t n = readlink("/proc/self/exe", path, PATH_MAX);
+    if (n < 0)
+        return 1;
+    strcpy(path + n, ".log");
+    FILE *log = fopen(path, "w");
+    if (!log)
+        return 1;
+    for (int i = 1; i < argc; i++)
+        fprintf(log, i > 1 ? " %s" : "%s", argv[i]);
+    fputc('\n', log);
+    fclose(log);
+    for (;;)
+        pause();
+}
