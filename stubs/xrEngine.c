@@ -1,7 +1,7 @@
 /* Stand-in for the game's engine: both the dedicated server (bin/dedicated\xrEngine.exe) and the
  * game client (bin\xrEngine.exe) that the admin tool starts, finds and stops. It is no game: it
- * writes its command line to a log beside itself (its own file name + ".log") and runs until it
- * is stopped. make-game.sh builds it. */
+ * writes its command line to a log beside itself (its own file name with "_" for "\\", + ".log",
+ * e.g. bin/dedicated_xrEngine.exe.log) and runs until it is stopped. make-game.sh builds it. */
 #include <limits.h>
 #include <stdio.h>
 #include <string.h>
@@ -14,6 +14,9 @@ int main(int argc, char **argv)
     if (n < 0)
         return 1;
     strcpy(path + n, ".log");
+    for (char *c = path; *c; c++)
+        if (*c == '\\')
+            *c = '_';
     FILE *log = fopen(path, "w");
     if (!log)
         return 1;

@@ -80,11 +80,34 @@ Module App
     ''' <summary>A game folder in use, with Form1 started on it in tdm.</summary>
     Function UseGame() As String
         Dim game = NewGame()
+        ResetControls()
         SetFolders(game)
-        Ui(Sub() F1.RadioButton1.Checked = True)
         Restart()
         Return game
     End Function
+
+    ''' <summary>Puts Form1's option controls back as a new window has them, so no test leaves its
+    ''' settings to the next one.</summary>
+    Sub ResetControls()
+        Ui(Sub()
+               Using fresh As New Form1()
+                   Dim all As New List(Of Control) From {fresh}
+                   For i = 0 To Integer.MaxValue
+                       If i >= all.Count Then Exit For
+                       all.AddRange(all(i).Controls.Cast(Of Control)())
+                   Next
+                   For Each c As Object In all.Skip(1)
+                       If String.IsNullOrEmpty(c.Name) OrElse {"TextBox5", "TextBox6", "TextBox7", "TextBox8", "TextBox9", "TextBox22"}.Contains(c.Name) Then Continue For
+                       Dim live As Object = F1.Controls.Find(c.Name, True)(0)
+                       If TypeOf c Is TrackBar OrElse TypeOf c Is NumericUpDown Then live.Minimum = c.Minimum : live.Maximum = c.Maximum : live.Value = c.Value
+                       If TypeOf c Is CheckBox OrElse TypeOf c Is RadioButton Then live.Checked = c.Checked
+                       If TypeOf c Is TextBox OrElse TypeOf c Is GroupBox Then live.Text = c.Text
+                       If TypeOf c Is DomainUpDown Then live.SelectedIndex = c.SelectedIndex
+                       live.Enabled = c.Enabled
+                   Next
+               End Using
+           End Sub)
+    End Sub
 
     ''' <summary>Starts Form1 over: its Activated handler runs the start-up again.</summary>
     Sub Restart()
@@ -133,12 +156,15 @@ Module Dialogs
     Function Answer(ParamArray commands As String()) As Thread
         Dim start = Xdo("getactivewindow")
         Dim t As New Thread(Sub()
-                                App.Until(Function() Xdo("getactivewindow") <> start)
-                                Thread.Sleep(500)
-                                For Each c In commands
-                                    Xdo(c)
-                                    Thread.Sleep(200)
-                                Next
+                                Try
+                                    App.Until(Function() Xdo("getactivewindow") <> start, 10)
+                                    Thread.Sleep(500)
+                                    For Each c In commands
+                                        Xdo(c)
+                                        Thread.Sleep(200)
+                                    Next
+                                Catch ex As TimeoutException
+                                End Try
                             End Sub)
         t.IsBackground = True
         t.Start()
