@@ -50,10 +50,9 @@ Partial Public Class Form1
         If GroupBox21.Enabled = True Then
 
             If CheckBox35.Checked = True Then statusrezult = "1" Else statusrezult = "0"
-            ' Str always writes a period as the decimal point, so 75 is sent as "0.75" on any
-            ' locale.
-            statusrezult = LTrim(Str(TrackBar14.Value / 100))
             Call statusworld("sv_vote_participants ", True)
+            ' Str always writes a period as the decimal point, so 75 is sent as ".75" on any
+            ' locale.
             statusrezult = LTrim(Str(TrackBar14.Value / 100))
             GroupBox24.Text = ("Процент голосов ") + LTrim(Str(TrackBar14.Value)) + "%"
             Call statusworld("sv_vote_quota ", True)

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
-Imports WindowsApplication6
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
