@@ -37,6 +37,8 @@ Partial Public Class Form1
 
         Dim strs, strs2, Path As String
 
+        ' Files are deleted through FileIO.FileSystem: Mono's My.Computer.FileSystem.DeleteFile with
+        ' these options looks for a folder of that name instead.
         If CheckBox46.Checked = True Then
             Path = TextBox22.Text & "\logs"
             If My.Computer.FileSystem.DirectoryExists(Path) Then
@@ -44,7 +46,7 @@ Partial Public Class Form1
                 ' surplus.
                 If My.Computer.FileSystem.GetFiles(Path, FileIO.SearchOption.SearchAllSubDirectories, New String() {"*.mdmp"}).Count > NumericUpDown17.Value Then
                     For Each foundFile As String In My.Computer.FileSystem.GetFiles(Path, FileIO.SearchOption.SearchAllSubDirectories, New String() {"*.mdmp"})
-                        My.Computer.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        FileIO.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                     Next
 
                 End If
@@ -58,7 +60,7 @@ Partial Public Class Form1
 
                 If My.Computer.FileSystem.GetFiles(Path, FileIO.SearchOption.SearchAllSubDirectories, New String() {"*.ltx"}).Count > NumericUpDown19.Value Then
                     For Each foundFile As String In My.Computer.FileSystem.GetFiles(Path, FileIO.SearchOption.SearchAllSubDirectories, New String() {"*.ltx"})
-                        My.Computer.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        FileIO.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                     Next
                 End If
 
@@ -67,7 +69,7 @@ Partial Public Class Form1
                     Form2.Dispose()
                     If CheckBox49.Checked = False Then
                         For Each foundFile As String In My.Computer.FileSystem.GetFiles(Path, FileIO.SearchOption.SearchAllSubDirectories, New String() {"*.jpg"})
-                            My.Computer.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                            FileIO.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                         Next
                     Else
 
@@ -101,6 +103,8 @@ Partial Public Class Form1
         ' Peak working set in whole megabytes, e.g. 536870912 bytes shows as 512. Str adds a
         ' leading space.
         Me.Text = "STALKER  ADMIN  " + ver + "  " + Str(Int(Process.GetProcessById(ProcessUser).PeakWorkingSet64 / 1024 / 1024)) + "Mb"
+        ' Under Mono a process this program started still answers after it has gone; HasExited tells.
+        If Process.GetProcessById(ProcessUser).HasExited Then Err.Raise(5)
 
         ' If the server's memory can't be read, the server is taken to have exited.
         If Err.Number <> 0 Then

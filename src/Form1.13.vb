@@ -100,12 +100,12 @@ Partial Public Class Form1
             Loop
             FileClose(2)
         End If
-        ' With no portcl, 5445 is used. Otherwise the first six characters are skipped, so
-        ' Mid("abcdefXYZ", 7) gives "XYZ".
+        ' With no portcl, 5445 is used. Otherwise the seven characters of "portcl=" are skipped, so
+        ' "portcl=5447" gives "5447".
         If portcl = "" Then
             port = LTrim(Str(5445))
         Else
-            port = LTrim(Mid(portcl, 7, Len(portcl)))
+            port = LTrim(Mid(portcl, 8, Len(portcl)))
         End If
         rez = " -fsltx ..\fsgame.ltx -start client(" & Label26.Text & "/port=" & port & "/Name=" & nickGamer & ")"
         If CheckBox37.Checked And Not (TextBox8.Text = "") Then rez = TextBox8.Text + rez

@@ -460,6 +460,8 @@ Partial Public Class Form1
         Dim ua As IntPtr = Process.GetProcessById(ProcessGame).ProcessorAffinity
         ' Affinity changed outside the tool is pulled back into the checkboxes.
         If ua.ToInt32 <> Gcpuval Then gcpuUp(True)
+        ' Under Mono a process this program started still answers after it has gone; HasExited tells.
+        If Process.GetProcessById(ProcessGame).HasExited Then Err.Raise(5)
         If Err.Number <> 0 Then BlockOffGame()
     End Sub
 

@@ -128,19 +128,20 @@ mamade:
                 'закрываем форму фуллскрин
                 Form2.Dispose()
                 'проходим по всем файлам с расширением *ltx и удаляем их
+                ' (through FileIO.FileSystem, as in Timer2_Tick, for Mono)
                 a = Me.TextBox6.Text
                 ' проверяем существует ли папка (directoryexist)
                 If My.Computer.FileSystem.DirectoryExists(a) Then
                     If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx").Count > 1 Then
                         For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx")
-                            My.Computer.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                            FileIO.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                         Next
                     End If
                     If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg").Count > 1 Then
                         'если отмечено то переносим в другую папку
                         If Me.CheckBox49.Checked = False Then
                             For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg")
-                                My.Computer.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                                FileIO.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                                 'либо удаляем
                             Next
                         Else

@@ -1,10 +1,10 @@
 /* Stand-in for the two launchers the admin tool runs from the game's bin folder: the server
  * controller (stalker_ccs.exe), called as "/wait <server> <arguments>", runs that server with its
  * arguments; the anti-cheat launcher (xrsace2_1510.exe) runs the client xrEngine.exe of the
- * current folder with the arguments it was given. Either way it waits for the program it
- * started, so the server or client is the process the tool's scans find. make-game.sh builds it. */
+ * current folder with the arguments it was given. It runs the program in its own place (exec), so
+ * the server or client is there, under its own name, as soon as the launcher is: the tool scans
+ * for it right after starting the launcher. make-game.sh builds it. */
 #include <string.h>
-#include <sys/wait.h>
 #include <unistd.h>
 
 int main(int argc, char **argv)
@@ -14,12 +14,6 @@ int main(int argc, char **argv)
         run = argv + 2;
     else
         argv[0] = "xrEngine.exe";
-    pid_t pid = fork();
-    if (pid == 0) {
-        execv(run[0], run);
-        _exit(127);
-    }
-    int status = 0;
-    waitpid(pid, &status, 0);
-    return WIFEXITED(status) ? WEXITSTATUS(status) : 1;
+    execv(run[0], run);
+    return 127;
 }

@@ -13,13 +13,13 @@ set -e
 dir=$1
 [ -n "$dir" ] || { echo "usage: $0 DIR" >&2; exit 2; }
 src=$(cd "$(dirname "$0")" && pwd)
-mkdir -p "$dir/bin/dedicated" "$dir/mp" "$dir/userdata/screenshots"
+mkdir -p "$dir/bin/dedicated" "$dir/mp" "$dir/userdata/Screenshots"
 dir=$(cd "$dir" && pwd)
 cc -O2 -o "$dir/bin/dedicated\\xrEngine.exe" "$src/xrEngine.c"
 cp "$dir/bin/dedicated\\xrEngine.exe" "$dir/bin\\xrEngine.exe"
 ln -sf "../dedicated\\xrEngine.exe" "$dir/bin/dedicated/xrEngine.exe"
 ln -sf "../bin\\xrEngine.exe" "$dir/bin/xrEngine.exe"
-cc -O2 -o "$dir/bin/stalker_ccs.exe" "$src/launcher.c"
+cc -O2 -static -o "$dir/bin/stalker_ccs.exe" "$src/launcher.c"
 cp "$dir/bin/stalker_ccs.exe" "$dir/bin/xrsace2_1510.exe"
 printf '$app_data_root$=true|false|%s/userdata\\\n' "$dir" > "$dir/bin/fsgame.ltx"
 printf 'mm_net_player_name Strelok\nmouse_sens 0.12\ng_always_run on\n' > "$dir/userdata/user.ltx"

@@ -19,6 +19,12 @@ Module App
         uiThread.Start()
         Until(Function() Application.OpenForms("Form1") IsNot Nothing)
         main = Application.OpenForms("Form1")
+        ' Before the tests' domain unloads, the UI thread is parked in managed code, where it can be
+        ' stopped; stopped inside a paint it can hang the unload.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                           main.BeginInvoke(New Action(Sub() Thread.Sleep(Timeout.Infinite)))
+                                                           Thread.Sleep(500)
+                                                       End Sub
         Until(Function() Ui(Function() Form1.actives = 1))
         Ui(Sub()
                FirstTitle = F1.Text

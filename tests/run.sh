@@ -8,7 +8,7 @@ runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9
 export HOME=$(mktemp -d) MONO_IOMAP=all
 out=$(mktemp)
 set +e
-xvfb-run -a -s "-screen 0 1280x1024x24" sh -c "matchbox-window-manager -use_titlebar no & sleep 1; mono '$runner' bin/Debug/net48/Tests.dll -noshadow" 2>&1 | tee "$out"
+xvfb-run -a -s "-screen 0 1280x1024x24" sh -c "matchbox-window-manager -use_titlebar no & sleep 1; mono --debug '$runner' bin/Debug/net48/Tests.dll -noshadow $*" 2>&1 | tee "$out"
 status=${PIPESTATUS[0]}
 set -e
 # The runner's summary as one closing line: "Tests: N passed, N failed, N skipped".
