@@ -1572,6 +1572,7 @@ Partial Class Form1
         '
         'NumericUpDown6
         '
+        Me.NumericUpDown6.Enabled = False
         Me.NumericUpDown6.Location = New System.Drawing.Point(309, 129)
         Me.NumericUpDown6.Maximum = New Decimal(New Integer() {100, 0, 0, 0})
         Me.NumericUpDown6.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
@@ -1582,6 +1583,7 @@ Partial Class Form1
         '
         'ComboBox2
         '
+        Me.ComboBox2.Enabled = False
         Me.ComboBox2.FormattingEnabled = True
         Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox2.Location = New System.Drawing.Point(405, 129)
@@ -1591,6 +1593,7 @@ Partial Class Form1
         '
         'TextBox14
         '
+        Me.TextBox14.Enabled = False
         Me.TextBox14.Location = New System.Drawing.Point(309, 156)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(300, 20)

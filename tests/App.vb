@@ -102,11 +102,11 @@ Module App
                    For Each c As Object In all.Skip(1)
                        If String.IsNullOrEmpty(c.Name) OrElse {"TextBox5", "TextBox6", "TextBox7", "TextBox8", "TextBox9", "TextBox22"}.Contains(c.Name) Then Continue For
                        Dim live As Object = F1.Controls.Find(c.Name, True)(0)
+                       live.Enabled = c.Enabled
                        If TypeOf c Is TrackBar OrElse TypeOf c Is NumericUpDown Then live.Minimum = c.Minimum : live.Maximum = c.Maximum : live.Value = c.Value
                        If TypeOf c Is CheckBox OrElse TypeOf c Is RadioButton Then live.Checked = c.Checked
                        If TypeOf c Is TextBox OrElse TypeOf c Is GroupBox Then live.Text = c.Text
                        If TypeOf c Is DomainUpDown Then live.SelectedIndex = c.SelectedIndex
-                       live.Enabled = c.Enabled
                    Next
                End Using
            End Sub)
