@@ -99,6 +99,8 @@ Partial Public Class Form1
 	''' 3d 4h 5min.
 	''' </summary>
 	Private Sub ComboBox4_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
+		' Mono raises this also when the selected entry is removed; there is nothing to show then.
+		If ComboBox4.SelectedIndex < 0 Then Exit Sub
 		Dim per = ComboBox4.SelectedIndex + 1
         Dim mi = Int(fultime(per) Mod 60)
 		Dim ch = Int((fultime(per) / 60) Mod 24)
