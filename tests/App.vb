@@ -8,11 +8,15 @@
 Module App
     Private main As Form
     Private ReadOnly Repo As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+    ''' <summary>The game folders the tests make, under tests/ and out of git.</summary>
+    Public ReadOnly Games As String = Path.Combine(Repo, "tests", "games")
     ''' <summary>Form1 right after the first start (no folders saved) and after a start with folders.</summary>
     Public FirstTitle As String, FirstPage As Integer, SavedStartLine As String
 
     Sub Start()
-        If main IsNot Nothing Then Exit Sub
+        Static started As Boolean
+        If started Then Exit Sub
+        started = True
         Dim uiThread As New Thread(Sub() WindowsApplication6.My.MyApplication.Main(New String() {}))
         uiThread.SetApartmentState(ApartmentState.STA)
         uiThread.IsBackground = True
@@ -62,7 +66,7 @@ Module App
 
     ''' <summary>A new game folder laid out by stubs/make-game.sh.</summary>
     Function NewGame() As String
-        Dim p = Process.Start(New ProcessStartInfo("sh", """" & Path.Combine(Repo, "stubs", "make-game.sh") & """ " & Path.Combine(Path.GetTempPath(), "game" & Guid.NewGuid().ToString("N").Substring(0, 8))) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim p = Process.Start(New ProcessStartInfo("sh", """" & Path.Combine(Repo, "stubs", "make-game.sh") & """ " & Path.Combine(Games, Guid.NewGuid().ToString("N").Substring(0, 8))) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim dir = p.StandardOutput.ReadToEnd().Trim()
         p.WaitForExit()
         Return dir
@@ -147,7 +151,7 @@ Module App
     Sub StopAll()
         For Each p In Process.GetProcesses()
             Try
-                If p.ProcessName.Contains("xrEngine") OrElse p.MainModule.FileName.EndsWith(".exe") AndAlso p.MainModule.FileName.Contains("/tmp/game") Then p.Kill()
+                If p.ProcessName.Contains("xrEngine") OrElse p.MainModule.FileName.StartsWith(Games) Then p.Kill()
             Catch
             End Try
         Next

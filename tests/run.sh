@@ -6,6 +6,7 @@ cd "$(dirname "$0")"
 dotnet build -nologo -v q Tests.vbproj
 runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe)
 export HOME=$(mktemp -d) MONO_IOMAP=all
+rm -rf games
 out=$(mktemp)
 set +e
 xvfb-run -a -s "-screen 0 1280x1024x24" sh -c "matchbox-window-manager -use_titlebar no & sleep 1; mono --debug '$runner' bin/Debug/net48/Tests.dll -noshadow $*" 2>&1 | tee "$out"
