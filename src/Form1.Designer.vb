@@ -2010,9 +2010,9 @@ Partial Class Form1
         '
         Me.TabControl2.Controls.Add(Me.TabPage6)
         Me.TabControl2.Controls.Add(Me.TabPage7)
-        Me.TabControl2.Location = New System.Drawing.Point(3, 278)
+        Me.TabControl2.Location = New System.Drawing.Point(241, 3)
         Me.TabControl2.Name = "TabControl2"
-        Me.TabControl2.Size = New System.Drawing.Size(240, 300)
+        Me.TabControl2.Size = New System.Drawing.Size(240, 400)
         Me.TabControl2.TabIndex = 154
         '
         'TabPage6
@@ -2105,7 +2105,7 @@ Partial Class Form1
         Me.GroupBox39.Controls.Add(Me.NumericUpDown8)
         Me.GroupBox39.Controls.Add(Me.Label4)
         Me.GroupBox39.Controls.Add(Me.NumericUpDown9)
-        Me.GroupBox39.Location = New System.Drawing.Point(234, 3)
+        Me.GroupBox39.Location = New System.Drawing.Point(3, 203)
         Me.GroupBox39.Name = "GroupBox39"
         Me.GroupBox39.Size = New System.Drawing.Size(225, 73)
         Me.GroupBox39.TabIndex = 163
@@ -2281,7 +2281,7 @@ Partial Class Form1
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(3, 584)
+        Me.Label28.Location = New System.Drawing.Point(241, 409)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(59, 13)
         Me.Label28.TabIndex = 180
@@ -2289,7 +2289,7 @@ Partial Class Form1
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(68, 584)
+        Me.TextBox17.Location = New System.Drawing.Point(306, 409)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(160, 20)
         Me.TextBox17.TabIndex = 181
@@ -2297,7 +2297,7 @@ Partial Class Form1
         'Label29
         '
         Me.Label29.AutoSize = True
-        Me.Label29.Location = New System.Drawing.Point(249, 3)
+        Me.Label29.Location = New System.Drawing.Point(241, 435)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(66, 13)
         Me.Label29.TabIndex = 182
@@ -2305,7 +2305,7 @@ Partial Class Form1
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(321, 3)
+        Me.TextBox18.Location = New System.Drawing.Point(313, 435)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(160, 20)
         Me.TextBox18.TabIndex = 183
@@ -2317,7 +2317,7 @@ Partial Class Form1
         Me.GroupBox14.Controls.Add(Me.Button25)
         Me.GroupBox14.Controls.Add(Me.Button26)
         Me.GroupBox14.Controls.Add(Me.Button28)
-        Me.GroupBox14.Location = New System.Drawing.Point(249, 29)
+        Me.GroupBox14.Location = New System.Drawing.Point(241, 461)
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(232, 77)
         Me.GroupBox14.TabIndex = 184
@@ -2378,7 +2378,7 @@ Partial Class Form1
         Me.GroupBox52.Controls.Add(Me.NumericUpDown20)
         Me.GroupBox52.Controls.Add(Me.Label22)
         Me.GroupBox52.Controls.Add(Me.CheckBox49)
-        Me.GroupBox52.Location = New System.Drawing.Point(249, 112)
+        Me.GroupBox52.Location = New System.Drawing.Point(487, 3)
         Me.GroupBox52.Name = "GroupBox52"
         Me.GroupBox52.Size = New System.Drawing.Size(232, 122)
         Me.GroupBox52.TabIndex = 190
@@ -2487,7 +2487,7 @@ Partial Class Form1
         'CheckBox48
         '
         Me.CheckBox48.AutoSize = True
-        Me.CheckBox48.Location = New System.Drawing.Point(249, 240)
+        Me.CheckBox48.Location = New System.Drawing.Point(487, 131)
         Me.CheckBox48.Name = "CheckBox48"
         Me.CheckBox48.Size = New System.Drawing.Size(94, 17)
         Me.CheckBox48.TabIndex = 200
@@ -2496,7 +2496,7 @@ Partial Class Form1
         '
         'Button34
         '
-        Me.Button34.Location = New System.Drawing.Point(349, 240)
+        Me.Button34.Location = New System.Drawing.Point(587, 131)
         Me.Button34.Name = "Button34"
         Me.Button34.Size = New System.Drawing.Size(80, 23)
         Me.Button34.TabIndex = 201
@@ -2506,7 +2506,7 @@ Partial Class Form1
         'GroupBox53
         '
         Me.GroupBox53.Controls.Add(Me.ListBox4)
-        Me.GroupBox53.Location = New System.Drawing.Point(249, 269)
+        Me.GroupBox53.Location = New System.Drawing.Point(487, 160)
         Me.GroupBox53.Name = "GroupBox53"
         Me.GroupBox53.Size = New System.Drawing.Size(315, 187)
         Me.GroupBox53.TabIndex = 202
@@ -2525,7 +2525,7 @@ Partial Class Form1
         'GroupBox54
         '
         Me.GroupBox54.Controls.Add(Me.ListBox5)
-        Me.GroupBox54.Location = New System.Drawing.Point(570, 3)
+        Me.GroupBox54.Location = New System.Drawing.Point(487, 353)
         Me.GroupBox54.Name = "GroupBox54"
         Me.GroupBox54.Size = New System.Drawing.Size(315, 187)
         Me.GroupBox54.TabIndex = 204
@@ -2546,7 +2546,7 @@ Partial Class Form1
         Me.GroupBox55.Controls.Add(Me.Label24)
         Me.GroupBox55.Controls.Add(Me.Label25)
         Me.GroupBox55.Controls.Add(Me.TextBox19)
-        Me.GroupBox55.Location = New System.Drawing.Point(570, 196)
+        Me.GroupBox55.Location = New System.Drawing.Point(487, 546)
         Me.GroupBox55.Name = "GroupBox55"
         Me.GroupBox55.Size = New System.Drawing.Size(315, 66)
         Me.GroupBox55.TabIndex = 206
@@ -2591,7 +2591,7 @@ Partial Class Form1
         '
         'Button35
         '
-        Me.Button35.Location = New System.Drawing.Point(570, 268)
+        Me.Button35.Location = New System.Drawing.Point(808, 3)
         Me.Button35.Name = "Button35"
         Me.Button35.Size = New System.Drawing.Size(120, 23)
         Me.Button35.TabIndex = 211
