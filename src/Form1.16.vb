@@ -118,7 +118,7 @@ Partial Public Class Form1
 	Private Sub CheckBox48_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox48.CheckedChanged
 		If CheckBox48.Checked = True Then
 			' statusrezult is reset before every statusworld call. The unchecked branch sends the
-			' same commands with "kill_text" and also stops Timer3.
+			' same commands with "kill_text" and also stops Timer4, which reads the statistics.
 			statusrezult = ""
 			statusworld("sv_dump_online_statistics_period 1", True)
 			statusrezult = ""
@@ -132,7 +132,7 @@ Partial Public Class Form1
 			statusworld("sv_statistic_collect 1", True)
 			statusrezult = "kill_text"
 			statusworld("sv_statistic_save", True)
-			Timer3.Enabled = False
+			Timer4.Enabled = False
 		End If
 	End Sub
 End Class

@@ -34,6 +34,8 @@ Public Class ConsoleTests
                Dim count = F1.ListBox2.Items.Count
                F1.NastPoUmolchaniu()
                Assert.Equal(count, F1.ListBox2.Items.Count)
+               Assert.Contains("Опция 'Коэф. изменения погоды'", F1.ListBox2.Items.Cast(Of String)())
+               Assert.Contains("Включить\выключить динамические источники света", F1.ListBox2.Items.Cast(Of String)())
                F1.ListBox2.SelectedItem = "Максимальный пинг"
                Assert.StartsWith("Устанавливает лимит пинга", F1.TextBox4.Text)
                Assert.Equal({1D, 2000D, 500D}, {F1.NumericUpDown6.Minimum, F1.NumericUpDown6.Maximum, F1.NumericUpDown6.Value})

@@ -36,9 +36,12 @@ Public Class StatsTests
             Ui(Sub() Assert.True(F1.Timer4.Enabled))
             Dump(game, 55)
             Until(Function() Ui(Function() F1.ListBox4.Items(0).ToString().EndsWith(" 55")))
+            Ui(Sub() F1.CheckBox48.Checked = False)
+            Ui(Sub() Assert.False(F1.Timer4.Enabled))
         Finally
             StopAll()
         End Try
+        Ui(Sub() F1.CheckBox48.Checked = True)
         Ui(Sub() F1.CheckBox48.Checked = False)
         Assert.DoesNotContain(File.ReadAllLines(game & "/userdata/all_server_settings.ltx"), Function(l) l.StartsWith("sv_dump_online") OrElse l.StartsWith("sv_statistic"))
     End Sub
