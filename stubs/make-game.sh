@@ -2,12 +2,15 @@
 # Lays out a game folder for a run of the admin tool (stand-ins, not the game):
 #   DIR/bin/dedicated\xrEngine.exe   the server stand-in (xrEngine.c), started as dedicated/xrEngine.exe
 #   DIR/bin\xrEngine.exe             the client stand-in (xrEngine.c), started as bin/xrEngine.exe
-#   DIR/bin/stalker_ccs.exe + .ini   the controller stand-in (launcher.c) and its settings
-#   DIR/bin/xrsace2_1510.exe         the anti-cheat launcher stand-in (launcher.c)
+#   DIR/bin/stalker_ccs.exe + .ini   the controller stand-in, a link to the server: started as
+#                                    "/wait <launch line>" it is that server; and its settings
+#   DIR/bin/xrsace2_1510.exe         the anti-cheat launcher stand-in, a link to the client: started, it
+#                                    is the client with the arguments it was given
 #   DIR/bin/fsgame.ltx               points $app_data_root$ at DIR/userdata\ (screenshots, user.ltx)
 #   DIR/mp                           two map files with level_name and level_ver lines
-# The backslashes are part of the file names: the kernel reports a program started through the
-# symlink under its real name, which is what the tool's process scans look for.
+# The backslashes are part of the file names: the kernel reports a program started through a
+# link under its real name, which is what the tool's process scans look for right after it starts
+# the controller or the anti-cheat launcher.
 # Usage: stubs/make-game.sh DIR
 set -e
 dir=$1
@@ -19,8 +22,8 @@ cc -O2 -o "$dir/bin/dedicated\\xrEngine.exe" "$src/xrEngine.c"
 cp "$dir/bin/dedicated\\xrEngine.exe" "$dir/bin\\xrEngine.exe"
 ln -sf "../dedicated\\xrEngine.exe" "$dir/bin/dedicated/xrEngine.exe"
 ln -sf "../bin\\xrEngine.exe" "$dir/bin/xrEngine.exe"
-cc -O2 -static -o "$dir/bin/stalker_ccs.exe" "$src/launcher.c"
-cp "$dir/bin/stalker_ccs.exe" "$dir/bin/xrsace2_1510.exe"
+ln -sf "dedicated\\xrEngine.exe" "$dir/bin/stalker_ccs.exe"
+ln -sf "../bin\\xrEngine.exe" "$dir/bin/xrsace2_1510.exe"
 printf '$app_data_root$=true|false|%s/userdata\\\n' "$dir" > "$dir/bin/fsgame.ltx"
 printf 'mm_net_player_name Strelok\nmouse_sens 0.12\ng_always_run on\n' > "$dir/userdata/user.ltx"
 # MapInfo reads the first 255 characters, so each map file holds at least that many.

@@ -1,7 +1,9 @@
 /* Stand-in for the game's engine: both the dedicated server (bin/dedicated\xrEngine.exe) and the
  * game client (bin\xrEngine.exe) that the admin tool starts, finds and stops. It is no game: it
  * writes its command line to a log beside itself (its own file name with "_" for "\\", + ".log",
- * e.g. bin/dedicated_xrEngine.exe.log) and runs until it is stopped. make-game.sh builds it. */
+ * e.g. bin/dedicated_xrEngine.exe.log) and runs until it is stopped. make-game.sh builds it and
+ * links the controller (stalker_ccs.exe) to the server and the anti-cheat launcher (xrsace2_1510.exe)
+ * to the client, so that starting either is starting the program it launches. */
 #include <limits.h>
 #include <stdio.h>
 #include <string.h>

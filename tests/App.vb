@@ -122,14 +122,22 @@ Module App
         Ui(Sub()
                F1.Text = "STALKER ADMIN v1.25"
                Form1.actives = 0
-               WindowsApplication6.My.MyProject.Forms.Form3.Show()
            End Sub)
-        Thread.Sleep(300)
-        Ui(Sub()
-               WindowsApplication6.My.MyProject.Forms.Form3.Hide()
-               F1.Activate()
-           End Sub)
-        Until(Function() Ui(Function() Form1.actives = 1))
+        ' Another window takes the focus and gives it back; a slow window manager may need a second try.
+        For attempt = 1 To 5
+            Ui(Sub() WindowsApplication6.My.MyProject.Forms.Form3.Show())
+            Thread.Sleep(300 * attempt)
+            Ui(Sub()
+                   WindowsApplication6.My.MyProject.Forms.Form3.Hide()
+                   F1.Activate()
+               End Sub)
+            Try
+                Until(Function() Ui(Function() Form1.actives = 1), 4)
+                Exit Sub
+            Catch ex As TimeoutException
+            End Try
+        Next
+        Throw New TimeoutException("Form1 was not activated again")
     End Sub
 
     ''' <summary>A user's move of the slider: its value, then its Scroll event.</summary>

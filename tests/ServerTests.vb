@@ -92,9 +92,8 @@ Public Class ServerTests
             For Each name In {"Button1", "Button9"}
                 Ui(Sub() Click(F1.Controls.Find(name, True)(0)))
                 Dim first = Server(game)
-                first.Kill()
-                Until(Function() Not Directory.Exists("/proc/" & first.Id))
                 Ui(Sub() My.Computer.Clipboard.SetText("fatal error" & vbNewLine & "stack trace:" & vbNewLine))
+                first.Kill()
                 Until(Function() Running(game & "/bin/dedicated\xrEngine.exe").Any(Function(p) p.Id <> first.Id))
                 Until(Function() Ui(Function() F1.Text.EndsWith("Mb")))
                 Ui(Sub() Assert.False(F1.Button1.Enabled))
