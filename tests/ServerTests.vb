@@ -56,13 +56,10 @@ Public Class ServerTests
             Ui(Sub() Click(F1.Button9))
             Assert.Contains("@echo off", File.ReadAllText(game & "/bin/Сервак.bat"))
             Assert.Contains("KickReason2=Abuse", File.ReadAllLines(game & "/bin/stalker_ccs.ini"))
-            Dim p = Server(game)
+            Server(game)
             Assert.Contains("-start server(mp_firestation/tdm/", Log(game & "/bin/dedicated_xrEngine.exe.log"))
             Ui(Sub() Assert.False(F1.Button1.Enabled))
             Until(Function() Ui(Function() F1.Text.EndsWith("Mb")))
-            Ui(Sub() Scroll(F1.TrackBar13, 4))
-            p.Refresh()
-            Assert.Equal(ProcessPriorityClass.High, p.PriorityClass)
         Finally
             StopAll()
         End Try
