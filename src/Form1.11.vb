@@ -25,8 +25,8 @@ Partial Public Class Form1
 
 
         ' RGB puts its first argument in the low byte, while FromArgb reads the low byte as blue,
-        ' so blue is passed first. For "xxxxx12,34,56)" this gives R=12, G=34, B=56.
-        TextBox11.ForeColor = Color.FromArgb(RGB(PozB, PozG, PozR))
+        ' so blue is passed first. For "xxxxx12,34,56)" this gives R=12, G=34, B=56, opaque.
+        TextBox11.ForeColor = Color.FromArgb(255, Color.FromArgb(RGB(PozB, PozG, PozR)))
     End Sub
 
 
@@ -139,7 +139,9 @@ Partial Public Class Form1
                 My.Computer.Clipboard.Clear()
 
                 ' Started records how the server was launched: 1 by Process.Start (Button1), 2
-                ' through the TextBox7 launcher (Button9). The restart repeats that same way.
+                ' through the TextBox7 launcher (Button9). The restart repeats that same way, from
+                ' TextBox5 as they do (Button2 moves the current folder to the game's root).
+                My.Computer.FileSystem.CurrentDirectory = TextBox5.Text
                 Select Case Started
 
                     Case 1

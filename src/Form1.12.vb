@@ -62,6 +62,7 @@ Partial Public Class Form1
         Form5.Visible = True
     End Sub
     Sub loadmaps(ByVal filedd)
+        Form5.ListBox2.Items.Clear()
         FileOpen(5, filedd, OpenMode.Input)
         While Not EOF(5)
             Dim line = LineInput(5)

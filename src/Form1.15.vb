@@ -112,9 +112,8 @@ check:  one = mapip
 
     Private Sub ListBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox3.SelectedIndexChanged
 
-        ' Any index except 0, including -1 for no selection, enables both buttons. This handler
-        ' never disables them.
-        If ListBox3.SelectedIndex <> 0 Then
+        ' Any picked reason enables both buttons. This handler never disables them.
+        If ListBox3.SelectedIndex <> -1 Then
             Button30.Enabled = True
             Button31.Enabled = True
         End If

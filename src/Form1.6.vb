@@ -132,12 +132,12 @@ mamade:
                 a = Me.TextBox6.Text
                 ' проверяем существует ли папка (directoryexist)
                 If My.Computer.FileSystem.DirectoryExists(a) Then
-                    If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx").Count > 1 Then
+                    If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx").Count > 0 Then
                         For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx")
                             FileIO.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                         Next
                     End If
-                    If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg").Count > 1 Then
+                    If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg").Count > 0 Then
                         'если отмечено то переносим в другую папку
                         If Me.CheckBox49.Checked = False Then
                             For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg")

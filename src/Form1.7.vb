@@ -137,13 +137,13 @@ Partial Public Class Form1
         ' two ends of the range.
         If TrackBar7.Value = 10 Then ffire = "1.0"
         If TrackBar7.Value = 20 Then ffire = "2.0"
+        ffire = "ffire=" + ffire
         ' The console command sends the raw slider value (5 gives "sv_friendlyfire 5"). The launch
         ' file gets the tenths form ("ffire=0.5").
         If ProcessUser <> 0 Then
             CommandServ = "sv_friendlyfire " + LTrim(Str(TrackBar7.Value))
             VervUpr()
         Else
-            ffire = "ffire=" + ffire
             bat()
         End If
 

@@ -1182,6 +1182,7 @@ Partial Class Form1
         '
         'TextBox11
         '
+        Me.TextBox11.BackColor = System.Drawing.Color.Black
         Me.TextBox11.Location = New System.Drawing.Point(6, 19)
         Me.TextBox11.MaxLength = 260
         Me.TextBox11.Multiline = True

@@ -25,8 +25,7 @@ Public Class Form5
     End Sub
 
     Private Sub Form5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Form1 reuses the form, so it is only hidden. loadmaps appends, so the rotation is emptied
-        ' and the next Button29 shows the file as it is.
+        ' Form1 reuses the form, so it is only hidden, with the rotation emptied.
         e.Cancel = True
         ListBox2.Items.Clear()
         Hide()

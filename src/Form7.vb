@@ -13,7 +13,7 @@ Public Class Form7
         FileDamp = ""
         Dim FileDateToFileDamp, FileDateToOnline
         Dim GamesPath = Form1.TextBox22.Text + "\logs\mp_stats\" + Form1.TextBox2.Text + "\games"
-        If My.Computer.FileSystem.GetFiles(GamesPath, FileIO.SearchOption.SearchTopLevelOnly, "*.ltx").Count = 0 Then Close()
+        If My.Computer.FileSystem.GetFiles(GamesPath, FileIO.SearchOption.SearchTopLevelOnly, "*.ltx").Count = 0 Then Close() : Exit Sub
         FileDateToOnline = My.Computer.FileSystem.GetFileInfo(Form1.TextBox22.Text + "\logs\mp_stats\" + Form1.TextBox2.Text + "\online_dump.ltx").CreationTime.Date
         ' Only the date part of the creation time is compared. If several files share that date,
         ' the last one enumerated wins.
@@ -21,7 +21,7 @@ Public Class Form7
             FileDateToFileDamp = My.Computer.FileSystem.GetFileInfo(FileC).CreationTime.Date
             If FileDateToFileDamp = FileDateToOnline Then FileDamp = FileC
         Next
-        If FileDamp = "" Then Dispose()
+        If FileDamp = "" Then Dispose() : Exit Sub
 
         loadNik()
     End Sub

@@ -23,6 +23,8 @@ Public Class ConsoleTests
         Finally
             StopAll()
         End Try
+        Ui(Sub() F1.RadioButton1.Checked = True)
+        Assert.Contains("/ffire=.5/", Ui(Function() F1.TextBox1.Text))
     End Sub
 
     <Fact>

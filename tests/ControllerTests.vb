@@ -9,7 +9,8 @@ Public Class ControllerTests
         Dim game = UseGame()
         Ui(Sub()
                Assert.Equal("Play fair", F1.TextBox11.Text)
-               Assert.Equal({255, 0, 0}, {CInt(F1.TextBox11.ForeColor.R), F1.TextBox11.ForeColor.G, F1.TextBox11.ForeColor.B})
+               Assert.Equal({255, 255, 0, 0}, {CInt(F1.TextBox11.ForeColor.A), F1.TextBox11.ForeColor.R, F1.TextBox11.ForeColor.G, F1.TextBox11.ForeColor.B})
+               Assert.Equal(Drawing.Color.Black.ToArgb(), F1.TextBox11.BackColor.ToArgb())
                Assert.Equal(5000, F1.NumericUpDown5.Value)
                Assert.Equal({True, True, False, False}, {F1.CheckBox26.Checked, F1.CheckBox27.Checked, F1.CheckBox28.Checked, F1.CheckBox29.Checked})
                Assert.Equal("Правила каждые 5 мин.", F1.GroupBox30.Text)
@@ -23,10 +24,10 @@ Public Class ControllerTests
            End Sub)
         ClickAnswering(Function() F1.Button23, "key Return")
         ClickAnswering(Function() F1.Button8, "type Spam", "key Return")
-        Ui(Sub() F1.ListBox3.SelectedIndex = 1)
+        Ui(Sub() F1.ListBox3.SelectedIndex = 0)
         ClickAnswering(Function() F1.Button30, "key ctrl+a", "type Rude", "key Return")
         Ui(Sub()
-               F1.ListBox3.SelectedIndex = 0
+               F1.ListBox3.SelectedIndex = 1
                Click(F1.Button31)
                Assert.Equal({"Rude", "Spam"}, Items(F1.ListBox3))
                F1.CheckedListBox1.SetItemChecked(3, True)

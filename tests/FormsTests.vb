@@ -7,7 +7,7 @@ Public Class FormsTests
         IO.File.WriteAllLines(file, {"sv_addmap mp_firestation/ver=1.0", "sv_addmap mp_pool/ver=1.1"})
         Dim rotation = Function() WindowsApplication6.My.MyProject.Forms.Form5
         Ui(Sub()
-               Click(F1.Button29)
+               Click(F1.Button29) : Click(F1.Button29)
                Assert.True(rotation().Visible)
                Assert.Equal({"mp_firestation", "mp_pool"}, rotation().ListBox2.Items.Cast(Of String)())
                rotation().ListBox1.SelectedItem = "mp_firestation"

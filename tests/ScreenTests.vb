@@ -42,7 +42,7 @@ Public Class ScreenTests
     Sub J20_ClearTheScreenshotsFolder(keep As Boolean)
         Dim game = UseGame()
         Dim shots = game & "/userdata/Screenshots"
-        For Each f In {"a.ltx", "b.ltx", "a.jpg", "b.jpg"}
+        For Each f In {"a.ltx", "a.jpg"}
             File.WriteAllText(shots & "/" & f, "x")
         Next
         Ui(Sub() F1.CheckBox49.Checked = keep)

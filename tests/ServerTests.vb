@@ -89,6 +89,9 @@ Public Class ServerTests
             For Each name In {"Button1", "Button9"}
                 Ui(Sub() Click(F1.Controls.Find(name, True)(0)))
                 Dim first = Server(game)
+                Until(Function() Ui(Function() F1.Button7.Enabled))
+                Ui(Sub() Click(F1.Button2))
+                Client(game)
                 Ui(Sub() My.Computer.Clipboard.SetText("fatal error" & vbNewLine & "stack trace:" & vbNewLine))
                 first.Kill()
                 Until(Function() Running(game & "/bin/dedicated\xrEngine.exe").Any(Function(p) p.Id <> first.Id))

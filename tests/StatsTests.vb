@@ -73,4 +73,14 @@ Public Class StatsTests
                log().Close()
            End Sub)
     End Sub
+
+    <Fact>
+    Sub J22_MatchLogsWithNoGameOfTheDumpsDayCloseAndForm1Answers()
+        Dim game = UseGame()
+        Dim old = Directory.CreateDirectory(Dump(game, 40) & "/games").FullName & "/game1.ltx"
+        File.WriteAllText(old, "[wpn_usage_player_0]")
+        File.SetLastWriteTime(old, New Date(2020, 1, 1))
+        Ui(Sub() Click(F1.Button35))
+        Assert.True(Tasks.Task.Run(Sub() Until(Function() Ui(Function() Application.OpenForms("Form7") Is Nothing))).Wait(25000))
+    End Sub
 End Class
