@@ -44,7 +44,8 @@ Partial Public Class Form1
                 Exit Sub
             End If
             ' Everything after the first space is taken as the list value, so "5 1" selects the
-            ' label for "1".
+            ' label for "1". A value with no space has no list part.
+            If InStr(buffer1, " ") = 0 Then Exit Sub
             Dim buffer2 = LTrim(RTrim(Mid(buffer1, InStr(buffer1, " "), Len(buffer1))))
             Dim buffer3 = buffer2
             If LTrim(RTrim(buffer2)) = "-1" Then buffer3 = "Всегда"
@@ -121,9 +122,9 @@ Partial Public Class Form1
         End If
 
         If ComboBox2.Enabled = True And NumericUpDown6.Enabled = True Then
-            ' With both controls enabled, this replaces the text copied just above, giving for
-            ' example "cmd 5,label".
-            My.Computer.Clipboard.SetText(Koomandskons + Glob + Str(NumericUpDown6.Value) + "," + ComboBox2.Items(ComboBox2.SelectedIndex))
+            ' With both controls enabled, the list's handler replaces the text copied just above
+            ' with the number and the list item's code, for example "cmd 5,1".
+            ComboBox2_SelectedIndexChanged(sender, e)
         End If
 
         TextBox15.Text = My.Computer.Clipboard.GetText
@@ -245,7 +246,8 @@ Partial Public Class Form1
 
 
     Private Sub TextBox16_TextChanged(sender As Object, e As EventArgs) Handles TextBox16.TextChanged
-        My.Computer.Clipboard.SetText(TextBox16.Text)
+        ' The clipboard takes no empty text, so clearing the box copies nothing.
+        If TextBox16.Text <> "" Then My.Computer.Clipboard.SetText(TextBox16.Text)
     End Sub
 
 

@@ -164,9 +164,9 @@ Partial Public Class Form1
                         Err.Clear()
 
                         ' Shell returns the launcher's ID, not the server's, so the server is then
-                        ' found by scanning for dedicated\xrEngine.exe. Wait is False, so the scan
-                        ' runs straight after launch.
-                        obj = Shell(TextBox7.Text & " /wait " & TextBox1.Text, AppWinStyle.NormalFocus, False, 20)
+                        ' found by scanning for dedicated\xrEngine.exe. Shell waits up to two
+                        ' seconds for the launcher, so the server it starts is there for the scan.
+                        obj = Shell(TextBox7.Text & " /wait " & TextBox1.Text, AppWinStyle.NormalFocus, True, 2000)
 
                         Dim Proccesses() As Process = Process.GetProcesses
 
@@ -174,7 +174,7 @@ Partial Public Class Form1
 
                         Dim stro
 
-                        For i As Integer = 0 To Process.GetProcesses.Length - 1
+                        For i As Integer = 0 To Proccesses.Length - 1
 
                             stro = Proccesses(i).ProcessName
 
@@ -294,7 +294,9 @@ Partial Public Class Form1
         My.Computer.FileSystem.CurrentDirectory = TextBox5.Text
 
         Dim obj As Object
-        obj = Shell(TextBox7.Text & " /wait " & TextBox1.Text, AppWinStyle.NormalFocus, False, 20)
+        ' The launcher starts the server a moment later; Shell waits up to two seconds for it, so
+        ' the scan below finds the server.
+        obj = Shell(TextBox7.Text & " /wait " & TextBox1.Text, AppWinStyle.NormalFocus, True, 2000)
 
         Dim proccesses() As Process = Process.GetProcesses
         Dim i
@@ -302,7 +304,7 @@ Partial Public Class Form1
 
         ProcessUser = 0
 
-        For i = 0 To Process.GetProcesses.Length - 1
+        For i = 0 To proccesses.Length - 1
 
             stro = proccesses(i).ProcessName
 
@@ -391,10 +393,11 @@ Partial Public Class Form1
             If My.Computer.FileSystem.FileExists("bin\xrEngine.exe") = True Then ProcessGame = Shell("bin\xrEngine.exe", AppWinStyle.NormalFocus, False, -1)
         End If
 
+        ' Without a client exe nothing was started, and the state stays as it is.
         If Err.Number <> 0 Then
             BlockOffGame()
             MsgBox(Err.Description)
-        Else
+        ElseIf ProcessGame <> 0 Then
             BlockOnGame()
         End If
 
@@ -432,7 +435,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim Stro
 
-        For i = 0 To Process.GetProcesses.Length - 1
+        For i = 0 To Proccesses.Length - 1
             Stro = Proccesses(i).ProcessName
 
             If InStr(UCase(Stro), UCase("xrEngine")) <> 0 Then
@@ -495,7 +498,7 @@ Partial Public Class Form1
         Button27.Enabled = False
 
         ' Timer2 compares the live affinity against cpuval every tick.
-        cpuval = CByte(Process.GetProcessById(ProcessUser).ProcessorAffinity)
+        cpuval = Process.GetProcessById(ProcessUser).ProcessorAffinity.ToInt32
         cpuUp(True)
 
         If CheckBox48.Checked = True Then

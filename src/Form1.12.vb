@@ -20,7 +20,7 @@ Partial Public Class Form1
         Dim processes As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcesses
         ProcessUser = 0
         ProcessGame = 0
-        For j As Integer = 0 To System.Diagnostics.Process.GetProcesses.Length - 1
+        For j As Integer = 0 To processes.Length - 1
             Dim processs As Object = processes(j).ProcessName
             If InStr(UCase(processs), UCase("xrEngine")) Then
                 If InStr(System.Diagnostics.Process.GetProcessById(processes(j).Id).MainModule.FileName, "dedicated\xrEngine.exe") Then
@@ -68,9 +68,9 @@ Partial Public Class Form1
             Dim line = LineInput(5)
             If InStr(line, "sv_addmap ") Then
                 ' Character 11 is the first one after "sv_addmap " (10 characters). The map name
-                ' is the text before the first "/".
+                ' is the text before the first "/", or all of it when there is none.
                 Dim commandos = Mid(line, 11, Len(line))
-                Form5.ListBox2.Items.Add(Mid(commandos, 1, InStr(commandos, "/") - 1))
+                Form5.ListBox2.Items.Add(Mid(commandos, 1, InStr(commandos & "/", "/") - 1))
             End If
         End While
         FileClose(5)
@@ -86,9 +86,9 @@ Partial Public Class Form1
         FileOpen(5, filers, OpenMode.Input)
         While Not EOF(5)
             Dim line = LineInput(5)
-            ' The first blank line is preceded by the map entry and then copied itself; every
+            ' The map entry goes before the first line, which is copied too, blank or not; every
             ' later line is copied unchanged.
-            If line = "" Then
+            If line = "" And writeok = 0 And writecommand = 0 Then
                 writeok = 1
                 PrintLine(4, "sv_addmap " + map + "/ver=" + MapInfo(map, "ver"))
             End If
@@ -96,8 +96,8 @@ Partial Public Class Form1
                 If writecommand > 0 Then
                     PrintLine(4, line)
                 Else
-                    ' The first line of the file is replaced by the map entry rather than copied.
                     PrintLine(4, "sv_addmap " + map + "/ver=" + MapInfo(map, "ver"))
+                    PrintLine(4, line)
                 End If
                 writecommand += 1
             Else
@@ -149,8 +149,8 @@ Partial Public Class Form1
             statusrezult = ""
             Exit Sub
         End If
-        ' From here on, file errors are ignored and execution continues with the next statement.
-        On Error Resume Next
+        ' From here on, a file error closes both files and leaves the settings file as it was.
+        On Error GoTo Oshibka
         If saveporametr = False And parametr <> "" Then
             statusrezult = ""
             FileOpen(6, filess, OpenMode.Input)
@@ -216,6 +216,9 @@ Partial Public Class Form1
             Kill(filess)
             Rename(filess & ".tmp", filess)
         End If
+        Exit Sub
+Oshibka:
+        FileClose(6, 7)
     End Sub
     Private Sub CheckBox35_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox35.CheckedChanged
         ' Changes are applied only while actives is 1; at any other time a control change neither

@@ -130,10 +130,11 @@ Partial Public Class Form1
             My.Computer.FileSystem.CurrentDirectory = TextBox5.Text
             ProcessGame = Shell(rez, 1)
         End If
+        ' Without the TextBox8 path nothing was started, and the state stays as it is.
         If Err.Number <> 0 Then
             BlockOffGame()
             MsgBox(Err.Description)
-        Else
+        ElseIf ProcessGame <> 0 Then
             BlockOnGame()
         End If
     End Sub

@@ -269,7 +269,8 @@ Partial Public Class Form1
             Else
                 CheckBox38.Checked = False
             End If
-            cpuval = c
+            ' The whole mask is kept, as Timer2 compares it with the live affinity.
+            cpuval = ua.ToInt32
             bell = 0
         End If
     End Sub
@@ -362,7 +363,7 @@ Partial Public Class Form1
             Else
                 CheckBox51.Checked = False
             End If
-            Gcpuval = c
+            Gcpuval = ua.ToInt32
             gbell = 0
         End If
     End Sub

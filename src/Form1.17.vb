@@ -16,6 +16,8 @@ Partial Public Class Form1
         Kolvo = 0
 
         FileOpen(22, FNdump, OpenMode.Input)
+        ' The file is closed however the read ends, so the next read can open it again.
+        Try
         IgrogNomer = -1
         KolvoIgrog = -1
         While Not EOF(22)
@@ -84,7 +86,9 @@ Partial Public Class Form1
 
             Me.GroupBox53.Text = "Игроков на сервере " + LTrim(Str(KolvoIgrog + 1))
         End While
+        Finally
         FileClose(22)
+        End Try
 
         i = -1
         If KolvoIgrog >= 0 Then
@@ -95,14 +99,17 @@ Partial Public Class Form1
             End If
             Me.ListBox4.Items.Clear()
             For n = 0 To KolvoIgrog
-                ' Names are padded to 19 columns; a longer name makes Space raise.
-                f = LTrim(RTrim(IgrogName(n))) + Space(19 - Len(LTrim(RTrim(IgrogName(n)))))
+                ' Names are padded to 19 columns; a longer name gets no padding.
+                f = LTrim(RTrim(IgrogName(n))) + Space(Math.Max(0, 19 - Len(LTrim(RTrim(IgrogName(n))))))
                 f = f + LTrim(Str(IgrogRival(n))) + Space(4 - Len(LTrim(Str(IgrogRival(n)))))
                 f = f + LTrim(Str(IgrogDead(n))) + Space(4 - Len(LTrim(Str(IgrogDead(n)))))
                 f = f + LTrim(Str(IgrogPing(n)))
                 Me.ListBox4.Items.Add(f)
             Next
             If Me.ListBox4.Items.Count > i And i >= 0 Then Me.ListBox4.SelectedIndex = i
+        Else
+            ' No player blocks: nobody is left on the server.
+            Me.ListBox4.Items.Clear()
         End If
         Exit Sub
     End Sub

@@ -138,21 +138,22 @@ Partial Public Class Form1
             Select Case b
                 Case "name"
                     ' Only the first 255 characters are read and lowercased. The key and the
-                    ' carriage return ending its value must fall within them.
+                    ' carriage return ending its value must fall within them, or the map name
+                    ' itself is returned.
                     desc$ = LCase(InputString((12), 255))
                     Mymp$ = Mid(desc$, InStr(desc$, "level_name = ") + 13, Len(desc$))
                     dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
-                    If dir$ = "" Then dir$ = a
+                    If dir$ = "" Or InStr(desc$, "level_name = ") = 0 Then dir$ = a
                 Case "ver"
                     desc$ = LCase(InputString((12), 255))
                     Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
                     dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
-                    If dir$ = "" Then dir$ = "1.0"
+                    If dir$ = "" Or InStr(desc$, "level_ver = ") = 0 Then dir$ = "1.0"
             End Select
             FileClose(12)
         Else
-            ' Without a level file, both "name" and "ver" return "1.0".
-            dir$ = "1.0"
+            ' Without a level file, "name" returns the map name and "ver" "1.0".
+            If b = "name" Then dir$ = a Else dir$ = "1.0"
             Return dir$
             If My.Computer.FileSystem.FindInFiles(TextBox9.Text, a, False, FileIO.SearchOption.SearchTopLevelOnly).Count > 0 Then
                 Glevel_FILE = My.Computer.FileSystem.FindInFiles(TextBox9.Text, a, False, FileIO.SearchOption.SearchTopLevelOnly)(0)

@@ -145,10 +145,10 @@ Partial Public Class Form1
         KeyPaste = ChrW(22)
 
 
-        If TextBox22.Text = "" And TextBox6.Text <> "" Then
+        If TextBox22.Text = "" And InStr(LCase(TextBox6.Text), "screenshots") > 1 Then
             ' Takes the part of TextBox6 before "screenshots", minus the separator in front of it.
-            ' For example, "C:\Game\screenshots" gives 9 - 2 = 7 characters, "C:\Game". This
-            ' assumes the path contains "screenshots".
+            ' For example, "C:\Game\screenshots" gives 9 - 2 = 7 characters, "C:\Game". A path
+            ' without "screenshots" after its first character leaves TextBox22 empty.
             TextBox22.Text = Mid(TextBox6.Text, 1, InStr(LCase(TextBox6.Text), "screenshots") - 2)
         End If
 
@@ -227,6 +227,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RadioButton1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton1.CheckedChanged
+        ' Only the button being checked sets the mode; the one being unchecked does nothing.
+        If Not RadioButton1.Checked Then Exit Sub
         loadTimMatch("/tdm/")
         GroupBox39.Enabled = True
         GroupBox42.Enabled = True
@@ -242,6 +244,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RadioButton2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton2.CheckedChanged
+        If Not RadioButton2.Checked Then Exit Sub
         loadTimMatch("/dm/")
         GroupBox39.Enabled = False
         GroupBox42.Enabled = False
@@ -257,6 +260,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RadioButton3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton3.CheckedChanged
+        If Not RadioButton3.Checked Then Exit Sub
         loadTimMatch("/cta/")
         GroupBox39.Enabled = True
         GroupBox42.Enabled = True
@@ -273,6 +277,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RadioButton4_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton4.CheckedChanged
+        If Not RadioButton4.Checked Then Exit Sub
         loadTimMatch("/ah/")
         GroupBox39.Enabled = True
         GroupBox42.Enabled = True

@@ -343,10 +343,10 @@ Partial Public Class Form1
         Dim result As DialogResult = FolderBrowserDialog1.ShowDialog()
         If result = DialogResult.OK Then
             TextBox5.Text = FolderBrowserDialog1.SelectedPath
-            ' Any selected path containing "bin" has its last four characters cut off, so
+            ' A selected path ending in "bin" has its last four characters cut off, so
             ' "D:\Game\bin" becomes "D:\Game". The root is needed to find "\mp", and "\bin" is
             ' added back below for the executables and fsgame.ltx.
-            If InStr(LCase(TextBox5.Text), "bin") <> 0 Then
+            If LCase(TextBox5.Text).EndsWith("bin") Then
                 TextBox5.Text = Mid(TextBox5.Text, 1, Len(TextBox5.Text) - 4)
             End If
             ' The mp folder is taken only while TextBox9 is empty. The map list is rebuilt only in
@@ -388,8 +388,8 @@ Partial Public Class Form1
                         TextBox22.Text = Mid(TextBox6.Text, 1, Len(TextBox6.Text) - 12)
                     End If
                 Loop
-                If My.Computer.FileSystem.DirectoryExists(TextBox6.Text) = False Then My.Computer.FileSystem.CreateDirectory(TextBox6.Text)
                 FileClose(9)
+                If My.Computer.FileSystem.DirectoryExists(TextBox6.Text) = False Then My.Computer.FileSystem.CreateDirectory(TextBox6.Text)
                 TextBox22.Text = Mid(TextBox6.Text, 1, Len(TextBox6.Text) - 12)
             End If
             My.Settings.Save()
@@ -429,8 +429,9 @@ Partial Public Class Form1
         For i = 0 To found - 1
             filepath = My.Computer.FileSystem.GetFiles(TextBox9.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.*").Item(i)
             filename = My.Computer.FileSystem.GetName(filepath)
-            ' The map name is the text before the first dot, so "name.ext.bak" gives "name".
-            maps = LTrim(RTrim(Mid(filename, 1, InStr(filename, ".") - 1)))
+            ' The map name is the text before the first dot, so "name.ext.bak" gives "name"; a name
+            ' without a dot is taken whole.
+            maps = LTrim(RTrim(Mid(filename, 1, InStr(filename & ".", ".") - 1)))
             ComboBox1.Items.Add(MapInfo(maps, "name"))
             Form5.ListBox1.Items.Add(MapInfo(maps, "name"))
         Next i

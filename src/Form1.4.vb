@@ -14,6 +14,8 @@ Partial Public Class Form1
         ' A missing folder or launch file leaves the form unchanged.
         If My.Computer.FileSystem.FileExists(path) = False Then Exit Sub
         FileOpen(1, path, OpenMode.Input)                               ' Open file.
+        ' The files are closed however the read ends, so the next load can open them again.
+        Try
         Do While Not EOF(1)
             Dim Line As Object
             Line = LineInput(1)               ' Read line into variable.
@@ -100,10 +102,9 @@ Partial Public Class Form1
                 If CBool(InStr(x, "estime=")) Then
                     NumericUpDown1.Value = Val(Mid(x, InStr(x, "estime=") + 7, Len(x)))
                     a = LTrim(Str(NumericUpDown1.Value))
-                    ' Minutes start after the hour digits and the colon, using the hours as
-                    ' rebuilt by Str. For example, "estime=9:05" gives a = "9", minutes 5, and
-                    ' timemap "estime=9:05" with the zero put back.
-                    NumericUpDown2.Value = Val(Mid(x, InStr(x, "estime=") + 7 + Len(a) + 1, Len(x)))
+                    ' Minutes start after the colon that follows "estime=". For example,
+                    ' "estime=09:05" gives a = "9", minutes 5, and timemap "estime=9:05".
+                    NumericUpDown2.Value = Val(Mid(x, InStr(InStr(x, "estime="), x, ":") + 1, Len(x)))
                     b = LTrim(Str(NumericUpDown2.Value))
                     If Len(b) = 1 Then b = "0" + b 'и добавляем сюда 0
                     timemap = "estime=" + a + ":" + b
@@ -361,6 +362,8 @@ Partial Public Class Form1
                 bat()
             End If
         Loop
-        FileClose(1)   ' Close file.
+        Finally
+        FileClose(1, 5)   ' Close file.
+        End Try
     End Sub
 End Class

@@ -168,6 +168,8 @@ Partial Public Class Form1
             Else
 
                 FileOpen(1, loadplhf, OpenMode.Input)
+                ' The file is closed however the read ends, so the next load can open it again.
+                Try
                 Dim sline
                 Dim line
                 Dim txt
@@ -310,9 +312,9 @@ Partial Public Class Form1
                         ' the value.
                         txt = StrReverse(Mid(line, InStr(line, "=") + 1, Len(line) - Len(Mid(line, 1, InStr(line, "="))) - 4))
 
-                        Dim itemadress = StrReverse(Mid(txt, 1, InStr(txt, "/") - 1))
+                        Dim itemadress = StrReverse(Mid(txt, 1, InStr(txt & "/", "/") - 1))
                         ' For "mapitem=Big Arena/maps/arena.map" the address is "arena" and the
-                        ' name is "Big Arena/maps".
+                        ' name is "Big Arena/maps". A value without "/" is all address.
                         Dim itemnik = StrReverse(Mid(txt, Len(itemadress) + 2, Len(txt)))
 
                         ' Entries are stored from row 1 up, and row 0 is not written here.
@@ -333,7 +335,9 @@ Partial Public Class Form1
 
                     End If
                 End While
+                Finally
                 FileClose(1)
+                End Try
 
                 ListMapControler()
             End If

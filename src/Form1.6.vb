@@ -17,9 +17,9 @@ Partial Public Class Form1
         Dim kilfile = Mid(Me.TextBox7.Text, 1, Len(Me.TextBox7.Text) - 4) & ".ini"
         Dim kilfile2 = Mid(Me.TextBox7.Text, 1, Len(Me.TextBox7.Text) - 4) & ".xxx"
         ' The new settings are written to a separate file, and the original is replaced only after
-        ' both files are closed.
-        FileOpen(2, kilfile2, OpenMode.Output)
+        ' both files are closed. The original is opened first, so a missing one leaves none open.
         FileOpen(1, kilfile, OpenMode.Input)
+        FileOpen(2, kilfile2, OpenMode.Output)
 
         Do While Not EOF(1)
             fereq = LineInput(1)
@@ -92,7 +92,7 @@ Partial Public Class Form1
             End If
 
             ' Kick reasons are always rewritten, numbered from 1 in ListBox3 order. An empty list
-            ' removes all of them.
+            ' removes all of them; a file without them gets them at its end, below.
             If InStr(LCase(fereq), LCase("KickReason1=")) <> 0 Then
                 For xxxxx = 0 To Me.ListBox3.Items.Count - 1
                     xxx = "KickReason" + LTrim(Str(xxxxx + 1)) + "=" + Me.ListBox3.Items(xxxxx)
@@ -108,6 +108,12 @@ Partial Public Class Form1
 mimo:
 mamade:
         Loop
+        ' xxxxx is still unset when the file had no KickReason1= line to write the reasons at.
+        If IsNothing(xxxxx) Then
+            For xxxxx = 0 To Me.ListBox3.Items.Count - 1
+                PrintLine(2, "KickReason" + LTrim(Str(xxxxx + 1)) + "=" + Me.ListBox3.Items(xxxxx))
+            Next
+        End If
         ' Both files have to be closed before Kill and Rename, which fail on an open file.
         FileClose(1)
         FileClose(2)

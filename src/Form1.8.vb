@@ -74,7 +74,7 @@ Partial Public Class Form1
         KonsolTD(p) = "hud_info^^^on/off^Опция 'Распознавание NPC'^Опция 'Распознавание NPC'" : p = p + 1
         KonsolTD(p) = "hud_weapon^^^on/off^Опция 'Показывать оружие'^Опция 'Показывать оружие'" : p = p + 1
         KonsolTD(p) = "input_exclusive_mode^^^^Включает автоматический ввод команд.^Включает автоматический ввод команд. Проще говоря, вам не потребуется нажимать Enter для ввода команды." : p = p + 1
-        KonsolTD(p) = "input_exclusive_mode^^^^Выводит список всех действий, на которые можно назначить клавиши^Выводит список всех действий, на которые можно назначить клавиши" : p = p + 1
+        KonsolTD(p) = "list_actions^^^^Выводит список всех действий, на которые можно назначить клавиши^Выводит список всех действий, на которые можно назначить клавиши" : p = p + 1
         KonsolTD(p) = "load^^^String^Загружает сохраненную игру с указанным именем^Загружает сохраненную игру с указанным именем" : p = p + 1
         KonsolTD(p) = "load_last_save^^^^Загружает последнюю сохраненную игру^Загружает последнюю сохраненную игру" : p = p + 1
         KonsolTD(p) = "main_menu^^^on/off^Отключает графический интерфейс^Отключает графический интерфейс" : p = p + 1
@@ -107,7 +107,7 @@ Partial Public Class Form1
         KonsolTD(p) = "r2_detail_bump^^^1/0^Включает детальный bump mapping^Включает детальный bump mapping" : p = p + 1
         KonsolTD(p) = "r2_dof_enable^^^1/0^Включает эффект Depth Of Field^Включает эффект Depth Of Field" : p = p + 1
         KonsolTD(p) = "r2_dof_far^0.000^10000.000^^Устанавливает расстояние до дальней плосктости для эффекта Depth Of Field^Устанавливает расстояние до дальней плосктости для эффекта Depth Of Field" : p = p + 1
-        KonsolTD(p) = "r2_dof_far^-10000.000^10000.000^^Устанавливает фокус для эффекта Depth Of Field^Устанавливает фокус для эффекта Depth Of Field" : p = p + 1
+        KonsolTD(p) = "r2_dof_focus^-10000.000^10000.000^^Устанавливает фокус для эффекта Depth Of Field^Устанавливает фокус для эффекта Depth Of Field" : p = p + 1
         KonsolTD(p) = "r2_dof_kernel^0.000^10.000^^Устанавливает ядро фильтра для эффекта Depth Of Field^Устанавливает ядро фильтра для эффекта Depth Of Field" : p = p + 1
         KonsolTD(p) = "r2_dof_near^-10000.000^10000.000^^Устанавливает расстояние до ближней плоскости для эффекта Depth Of Field^Устанавливает расстояние до ближней плоскости для эффекта Depth Of Field" : p = p + 1
         KonsolTD(p) = "r2_dof_sky^-10000.000^10000.000^^Устанавливает константу dof_params в шейдер^Устанавливает константу dof_params в шейдер" : p = p + 1
@@ -148,7 +148,7 @@ Partial Public Class Form1
         KonsolTD(p) = "r2_sun_depth_far_bias^-0.500^0.500^^r2_sun_depth_far_bias^Описания нет" : p = p + 1
         KonsolTD(p) = "r2_sun_depth_far_scale^0.500^1.500^^r2_sun_depth_far_scale^Описания нет" : p = p + 1
         KonsolTD(p) = "r2_sun_depth_near_bias^-0.500^0.500^^r2_sun_depth_near_bias^Описания нет" : p = p + 1
-        KonsolTD(p) = "r2_sun_depth_near_bias^0.500^1.500^^r2_sun_depth_near_bias^Описания нет" : p = p + 1
+        KonsolTD(p) = "r2_sun_depth_near_scale^0.500^1.500^^r2_sun_depth_near_scale^Описания нет" : p = p + 1
         KonsolTD(p) = "r2_sun_details^^^1/0^Опция 'Тени от Травы'^Опция 'Тени от Травы'" : p = p + 1
         KonsolTD(p) = "r2_sun_focus^^^1/0^Фокус солнечных теней^Фокус солнечных теней" : p = p + 1
         KonsolTD(p) = "r2_sun_lumscale^-1.000^3.000^^Яркость света от Солнца.^Яркость света от Солнца." : p = p + 1
@@ -321,10 +321,10 @@ Partial Public Class Form1
         KonsolTD(p) = "sv_returnplayers^^^0/1^Возвращение игроков на базу^Включает возврат всех игроков на свои базы после доставки артефакта на базу" : p = p + 1
         ' The upper bound of 60000 is the widest integer range in the table.
         KonsolTD(p) = "sv_rpoint_freeze_time^0^60000^^sv_rpoint_freeze_time^Описания нет" : p = p + 1
-        KonsolTD(p) = "sv_savescreenshots^^^0/1^Включает сохренение загруженных конфиг-дампов^Включает сохренение загруженных конфиг-дампов" : p = p + 1
-        KonsolTD(p) = "sv_returnplayers^^^0/1^Включает сохранение загруженных скриншотов^Включает сохранение загруженных скриншотов" : p = p + 1
+        KonsolTD(p) = "sv_saveconfigs^^^0/1^Включает сохренение загруженных конфиг-дампов^Включает сохренение загруженных конфиг-дампов" : p = p + 1
+        KonsolTD(p) = "sv_savescreenshots^^^0/1^Включает сохранение загруженных скриншотов^Включает сохранение загруженных скриншотов" : p = p + 1
         KonsolTD(p) = "sv_setenvtime^0.00^23.59^^Устанавливает время суток в игре^Устанавливает время суток в игре" : p = p + 1
-        KonsolTD(p) = "sv_setweather^^map/night/morning/day/tuman/rain/evening/sun_shafts^^Устанавливает погоду^Устанавливает погоду" : p = p + 1
+        KonsolTD(p) = "sv_setweather^^^map/night/morning/day/tuman/rain/evening/sun_shafts^Устанавливает погоду^Устанавливает погоду" : p = p + 1
         KonsolTD(p) = "sv_shieldedbases^^^0/1^Включает неуязвимость игроков на своих базах в режимах AH и CTA^Включает неуязвимость игроков на своих базах в режимах AH и CTA" : p = p + 1
         KonsolTD(p) = "sv_show_player_scores_time^1^20^^sv_show_player_scores_time^Описания нет" : p = p + 1
         KonsolTD(p) = "sv_spectr_firsteye^^^0/1^Наблюдатель от первого лица^" : p = p + 1
@@ -336,7 +336,7 @@ Partial Public Class Form1
         ' team 2 each get their own row with the same range.
         KonsolTD(p) = "sv_startteammoney 1^0^1000000^^Устанавливает количество стартовых денег^Устанавливает количество стартовых денег для свободы" : p = p + 1
         KonsolTD(p) = "sv_startteammoney 2^0^1000000^^Устанавливает количество стартовых денег^Устанавливает количество стартовых денег для наеников" : p = p + 1
-        KonsolTD(p) = "sv_satistic_collect^^^0/1^Включает ведение расширенной статистики^Включает ведение расширенной статистики" : p = p + 1
+        KonsolTD(p) = "sv_statistic_collect^^^0/1^Включает ведение расширенной статистики^Включает ведение расширенной статистики" : p = p + 1
         KonsolTD(p) = "sv_statistic_save^^^^Сохранение статистики^Включает ведение расширенной статистики" : p = p + 1
         KonsolTD(p) = "sv_status^^^^Загружает конфиг all_server_settings.ltx^Загружает конфиг all_server_settings.ltx" : p = p + 1
         KonsolTD(p) = "sv_teamkill_limit^0^100^^Устанавливает максимальное количество союзников, которое игроки могут убить^Устанавливает максимальное количество союзников, которое игроки могут убить" : p = p + 1

@@ -75,11 +75,11 @@ NachaloA:
             Do Until EOF(2)
                 ' The added leading space lets a name at the very start of the line match " NAME
                 ' ". A trailing space is also required, so a name with nothing after it never
-                ' matches.
+                ' matches. The value is what follows the name, wherever the name stands.
                 line = " " & LineInput(2)
                 If InStr(UCase(line), " " + UCase(ii1) + " ") <> 0 Then
                     'нашли строку с командой в user.ltx !!!
-                    ConsolTDfile(i) = RTrim(LTrim(Mid(line, Len(ii1) + 2, Len(line))))
+                    ConsolTDfile(i) = RTrim(LTrim(Mid(line, InStr(UCase(line), " " + UCase(ii1) + " ") + Len(ii1) + 1, Len(line))))
                 End If
             Loop
             FileClose(2)
@@ -95,7 +95,7 @@ NachaloA:
                 line = " " & LineInput(1)
                 If InStr(UCase(line), " " + UCase(ii1) + " ") <> 0 Then
                     'нашли строку с командой в all_server_settings.ltx!!!
-                    ConsolTDfile(i) = RTrim(LTrim(Mid(line, Len(ii1) + 2, Len(line))))
+                    ConsolTDfile(i) = RTrim(LTrim(Mid(line, InStr(UCase(line), " " + UCase(ii1) + " ") + Len(ii1) + 1, Len(line))))
                 End If
             Loop
             FileClose(1)
@@ -157,9 +157,9 @@ NachaloA:
             End If
         End If
 
-        ' b still holds the sign spacing from above, because the branch that overwrites it needs
-        ' the number box disabled.
-        If ComboBox2.Enabled = True And NumericUpDown6.Enabled = True Then My.Computer.Clipboard.SetText(Koomandskons + b + Str(NumericUpDown6.Value) + "," + ComboBox2.Items(ComboBox2.SelectedIndex))
+        ' With the number and the list both enabled, the list's handler copies the number and the
+        ' list item's code.
+        If ComboBox2.Enabled = True And NumericUpDown6.Enabled = True Then ComboBox2_SelectedIndexChanged(sender, e)
         If TextBox14.Enabled = True Then ' ВЫВОД ПЕРЕМЕННОЙ В БУФЕР для TextBox14
             My.Computer.Clipboard.SetText(Koomandskons + " " + TextBox14.Text)
         End If

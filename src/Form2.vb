@@ -97,6 +97,8 @@ picLoad()
 
         ' Read through the file system, which also takes the backslash paths built from TextBox6.
         Dim img = Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes(Form1.ListImage)))
+        ' The picture shown so far is released before the new one takes its place.
+        If PictureBox1.BackgroundImage IsNot Nothing Then PictureBox1.BackgroundImage.Dispose()
         PictureBox1.BackgroundImage = img
     End Sub
 

@@ -104,8 +104,8 @@ Module App
                        all.AddRange(all(i).Controls.Cast(Of Control)())
                    Next
                    For Each c As Object In all.Skip(1)
-                       ' The folders stay; TextBox16 copies its text to the clipboard, which takes no empty text.
-                       If String.IsNullOrEmpty(c.Name) OrElse {"TextBox5", "TextBox6", "TextBox7", "TextBox8", "TextBox9", "TextBox22", "TextBox16"}.Contains(c.Name) Then Continue For
+                       ' The folders stay.
+                       If String.IsNullOrEmpty(c.Name) OrElse {"TextBox5", "TextBox6", "TextBox7", "TextBox8", "TextBox9", "TextBox22"}.Contains(c.Name) Then Continue For
                        Dim live As Object = F1.Controls.Find(c.Name, True)(0)
                        live.Enabled = c.Enabled
                        If TypeOf c Is TrackBar OrElse TypeOf c Is NumericUpDown Then live.Minimum = c.Minimum : live.Maximum = c.Maximum : live.Value = c.Value

@@ -53,6 +53,11 @@ Public Class ConsoleTests
                Assert.Equal("g_always_run off", F1.TextBox15.Text)
                F1.ComboBox2.SelectedIndex = 0
                Assert.Equal("g_always_run on", My.Computer.Clipboard.GetText())
+               F1.ListBox2.SelectedItem = "Устанавливает погоду"
+               Assert.Equal({False, True}, {F1.NumericUpDown6.Enabled, F1.ComboBox2.Enabled})
+               Assert.Equal({"map", "night", "morning", "day", "tuman", "rain", "evening", "sun_shafts"}, F1.ComboBox2.Items.Cast(Of String)())
+               F1.ComboBox2.SelectedItem = "rain"
+               Assert.Equal("sv_setweather rain", F1.TextBox15.Text)
                F1.ListBox2.SelectedItem = "Загрузка конфиг. файла"
                Assert.True(F1.TextBox14.Enabled)
                F1.TextBox14.Text = "my.ltx"
@@ -69,6 +74,8 @@ Public Class ConsoleTests
         Ui(Sub() F1.ColorDialog1.Color = Drawing.Color.FromArgb(255, 0, 0))
         ClickAnswering(Function() F1.Button22, "key Return")
         Ui(Sub() Assert.Equal("%c[1,255,0,0]", F1.TextBox16.Text))
+        Assert.Equal("%c[1,255,0,0]", Clip())
+        Ui(Sub() F1.TextBox16.Text = "")
         Assert.Equal("%c[1,255,0,0]", Clip())
     End Sub
 End Class

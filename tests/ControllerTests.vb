@@ -48,6 +48,12 @@ Public Class ControllerTests
                       "AutoCheckEnable=1", "HighlightClients=0", "ForceAntiCheat=0", "ActivateRules=5", "StrongSync=3", "DenyObject=3/25/26/43",
                       "SetTimeBan=120/1440/1470", "MapItem1=Firestation/mp_firestation 1.0", "MapItem2=Pool/mp_pool 1.0",
                       "KickReason1=Rude", "KickReason2=Spam"}, File.ReadAllLines(game & "/bin/stalker_ccs.ini"))
+        ' Saved once with no kick reasons, the file takes them again at the next save.
+        Ui(Sub()
+               F1.ListBox3.Items.Clear() : F1.SaveIniKontroler()
+               F1.ListBox3.Items.Add("Spam") : F1.SaveIniKontroler()
+           End Sub)
+        Assert.Contains("KickReason1=Spam", File.ReadAllLines(game & "/bin/stalker_ccs.ini"))
     End Sub
 
     <Fact>

@@ -1,7 +1,16 @@
 Public Class FolderTests
     <Fact>
     Sub J2_ChooseGameFolder()
+        ' A folder whose fsgame.ltx names no screenshots folder fails, and leaves fsgame.ltx closed.
+        Dim bare = NewGame()
+        File.WriteAllText(bare & "/bin/fsgame.ltx", "")
+        Ui(Sub()
+               F1.TextBox6.Text = ""
+               F1.FolderBrowserDialog1.SelectedPath = bare & "/bin"
+           End Sub)
+        Assert.ThrowsAny(Of Exception)(Sub() ClickAnswering(Function() F1.Button4, "key Return"))
         Dim game = NewGame()
+        File.WriteAllText(game & "/mp/readme", "")
         Ui(Sub()
                F1.TextBox9.Text = "" : F1.TextBox7.Text = "" : F1.TextBox8.Text = ""
                F1.FolderBrowserDialog1.SelectedPath = game & "/bin"
@@ -14,8 +23,8 @@ Public Class FolderTests
                Assert.Equal(game & "\bin\xrsace2_1510.exe", F1.TextBox8.Text)
                Assert.Equal(game & "/userdata\Screenshots", F1.TextBox6.Text)
                Assert.Equal(game & "/userdata", F1.TextBox22.Text)
-               Assert.Equal({"mp_firestation", "mp_pool"}, F1.ComboBox1.Items.Cast(Of String)().OrderBy(Function(m) m))
-               Assert.Equal({"mp_firestation", "mp_pool"}, WindowsApplication6.My.MyProject.Forms.Form5.ListBox1.Items.Cast(Of String)().OrderBy(Function(m) m))
+               Assert.Equal({"mp_firestation", "mp_pool", "readme"}, F1.ComboBox1.Items.Cast(Of String)().OrderBy(Function(m) m))
+               Assert.Equal({"mp_firestation", "mp_pool", "readme"}, WindowsApplication6.My.MyProject.Forms.Form5.ListBox1.Items.Cast(Of String)().OrderBy(Function(m) m))
            End Sub)
     End Sub
 

@@ -4,7 +4,7 @@ Public Class FormsTests
     Sub J23_MapRotation()
         Dim game = UseGame()
         Dim file = game & "/userdata/maprot_list.ltx"
-        IO.File.WriteAllLines(file, {"sv_addmap mp_firestation/ver=1.0", "sv_addmap mp_pool/ver=1.1"})
+        IO.File.WriteAllLines(file, {"sv_addmap mp_firestation/ver=1.0", "sv_addmap mp_pool"})
         Dim rotation = Function() WindowsApplication6.My.MyProject.Forms.Form5
         Ui(Sub()
                Click(F1.Button29) : Click(F1.Button29)

@@ -2,7 +2,7 @@
 Public Class LaunchTests
     <Fact>
     Sub J4_EachOptionChangesItsKey()
-        UseGame()
+        Dim game = UseGame()
         Ui(Sub()
                Dim line = Function() F1.TextBox1.Text
                F1.TextBox2.Text = "Arena" : Assert.Contains("/hname=Arena/", line())
@@ -19,6 +19,12 @@ Public Class LaunchTests
                F1.NumericUpDown12.Value = 30 : Assert.Contains("/dmgblock=30/", line())
                F1.NumericUpDown12.Value = 0 : Assert.DoesNotContain("dmgblock=", line())
            End Sub)
+        ' A launch file that fails to load is closed for the next load.
+        File.WriteAllText(game & "/bin/Сервак.bat", "dedicated\xrEngine.exe -i -start server(mp_pool/tdm/maxplayers=40/)")
+        Assert.ThrowsAny(Of Exception)(Sub() Ui(Sub() F1.LoadNastroiki()))
+        File.WriteAllText(game & "/bin/Сервак.bat", "dedicated\xrEngine.exe -i -start server(mp_pool/tdm/maxplayers=20/)")
+        Ui(Sub() F1.LoadNastroiki())
+        Ui(Sub() Assert.Equal(20, F1.TrackBar1.Value))
     End Sub
 
     <Theory>

@@ -19,7 +19,9 @@ Public Class ScreenTests
                Dim files = F1.ListBox1.Items.Cast(Of String)().Select(Function(f) Path.GetFileNameWithoutExtension(f)).ToArray()
                Assert.Equal({"a", "b"}, files.OrderBy(Function(f) f))
                Assert.Equal(files(0), viewer().Text)
+               Dim shown = viewer().PictureBox1.BackgroundImage
                viewer().Button2.PerformClick() : Assert.Equal(files(1), viewer().Text)
+               Assert.ThrowsAny(Of Exception)(Function() shown.Width)
                viewer().Button2.PerformClick() : Assert.Equal(files(0), viewer().Text)
                viewer().Button1.PerformClick() : Assert.Equal(files(1), viewer().Text)
                F1.CheckBox33.Checked = False : Assert.Equal(ImageLayout.Stretch, viewer().PictureBox1.BackgroundImageLayout)

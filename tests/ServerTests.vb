@@ -60,6 +60,14 @@ Public Class ServerTests
             Assert.Contains("-start server(mp_firestation/tdm/", Log(game & "/bin/dedicated_xrEngine.exe.log"))
             Ui(Sub() Assert.False(F1.Button1.Enabled))
             Until(Function() Ui(Function() F1.Text.EndsWith("Mb")))
+            StopAll()
+            ' A controller that starts the server a moment after it starts itself.
+            File.WriteAllText(game & "/bin/late.exe", "#!/bin/sh" & vbLf & "sleep 0.5" & vbLf & "exec '" & game & "/bin/dedicated/xrEngine.exe' ""$@""" & vbLf)
+            Process.Start("chmod", "+x '" & game & "/bin/late.exe'").WaitForExit()
+            File.Copy(game & "/bin/stalker_ccs.ini", game & "/bin/late.ini")
+            Ui(Sub() F1.TextBox7.Text = game & "\bin\late.exe")
+            Ui(Sub() Click(F1.Button9))
+            Ui(Sub() Assert.False(F1.Button1.Enabled))
         Finally
             StopAll()
         End Try

@@ -42,6 +42,16 @@ Public Class StatsTests
             StopAll()
         End Try
         Ui(Sub() F1.CheckBox48.Checked = True)
+        ' A dump cut short fails only its own read; then a name past 19 columns, then nobody left.
+        Dim online = Dump(game, 40) & "/online_dump.ltx"
+        File.WriteAllLines(online, Block(0, "Strelok", 5, 40).Take(5))
+        Assert.ThrowsAny(Of Exception)(Sub() Ui(Sub() Click(F1.Button34)))
+        File.WriteAllLines(online, Block(0, "Strelok_of_the_Zone_1", 5, 40))
+        Ui(Sub() Click(F1.Button34))
+        Ui(Sub() Assert.Equal({"Strelok_of_the_Zone_15   2   40"}, F1.ListBox4.Items.Cast(Of String)()))
+        File.WriteAllLines(online, {"online_time_sec = 3725"})
+        Ui(Sub() Click(F1.Button34))
+        Ui(Sub() Assert.Empty(F1.ListBox4.Items))
         Ui(Sub() F1.CheckBox48.Checked = False)
         Assert.DoesNotContain(File.ReadAllLines(game & "/userdata/all_server_settings.ltx"), Function(l) l.StartsWith("sv_dump_online") OrElse l.StartsWith("sv_statistic"))
     End Sub

@@ -49,5 +49,11 @@ Public Class WorldTests
                Form1.statusrezult = "kill_text" : F1.statusworld("sv_other ", True)
            End Sub)
         Assert.Equal({"sv_vote_time 3", "sv_new 7"}, IO.File.ReadAllLines(file))
+        ' A copy that can't be written leaves the file as it was.
+        Directory.CreateDirectory(file & ".tmp")
+        Ui(Sub()
+               Form1.statusrezult = "4" : F1.statusworld("sv_vote_time ", True)
+           End Sub)
+        Assert.Equal({"sv_vote_time 3", "sv_new 7"}, IO.File.ReadAllLines(file))
     End Sub
 End Class
