@@ -23,16 +23,16 @@ Partial Public Class Form1
             ' and number. An entry with fewer than five "^" gives Mid a negative length and
             ' throws.
             ii1 = Mid(KonsolTD(i), 1, InStr(KonsolTD(i), "^") - 1) ' отделяем левую часть: имя команды
-            ii6 = CStr(Mid(KonsolTD(i), InStr(KonsolTD(i), "^") + 1, Len(KonsolTD(i)))) ' нарезка от метки "^"
-            ii2 = CStr(Mid(ii6, 1, InStr(ii6, "^") - 1)) ' отделяем левую часть: минимальное значение
-            ii7 = CStr(Mid(ii6, InStr(ii6, "^") + 1, Len(ii6))) 'нарезка от метки "^"
-            ii3 = CStr(Mid(ii7, 1, InStr(ii7, "^") - 1)) ' отделяем левую часть: максимальное значение
-            ii6 = CStr(Mid(ii7, InStr(ii7, "^") + 1, Len(ii7))) ' нарезка от метки "^"
-            ii4 = CStr(Mid(ii6, 1, InStr(ii6, "^") - 1)) 'отделяем левую часть: тип входных данных
-            ii7 = CStr(Mid(ii6, InStr(ii6, "^") + 1, Len(ii6))) ' нарезка от метки "^"
-            ii5 = CStr(Mid(ii7, 1, InStr(ii7, "^") - 1)) ' отделяем левую часть
-            ii6 = CStr(Mid(ii7, InStr(ii7, "^") + 1, Len(ii7))) ' нарезка от метки "^"
-            ii8 = CStr(Mid(ii6, 1, Len(ii6))) ' номер команды
+            ii6 = Mid(KonsolTD(i), InStr(KonsolTD(i), "^") + 1, Len(KonsolTD(i))) ' нарезка от метки "^"
+            ii2 = Mid(ii6, 1, InStr(ii6, "^") - 1) ' отделяем левую часть: минимальное значение
+            ii7 = Mid(ii6, InStr(ii6, "^") + 1, Len(ii6)) 'нарезка от метки "^"
+            ii3 = Mid(ii7, 1, InStr(ii7, "^") - 1) ' отделяем левую часть: максимальное значение
+            ii6 = Mid(ii7, InStr(ii7, "^") + 1, Len(ii7)) ' нарезка от метки "^"
+            ii4 = Mid(ii6, 1, InStr(ii6, "^") - 1) 'отделяем левую часть: тип входных данных
+            ii7 = Mid(ii6, InStr(ii6, "^") + 1, Len(ii6)) ' нарезка от метки "^"
+            ii5 = Mid(ii7, 1, InStr(ii7, "^") - 1) ' отделяем левую часть
+            ii6 = Mid(ii7, InStr(ii7, "^") + 1, Len(ii7)) ' нарезка от метки "^"
+            ii8 = Mid(ii6, 1, Len(ii6)) ' номер команды
 
             ' Only the label is listed, and on selection the list index is reused directly as the
             ' KonsolTD index.
@@ -57,16 +57,16 @@ NachaloA:
         i = ListBox2.SelectedIndex
 
         ii1 = Mid(KonsolTD(i), 1, InStr(KonsolTD(i), "^") - 1) ' отделяем левую часть: имя команды
-        ii6 = CStr(Mid(KonsolTD(i), InStr(KonsolTD(i), "^") + 1, Len(KonsolTD(i)))) ' нарезка от метки "^"
-        ii2 = CStr(Mid(ii6, 1, InStr(ii6, "^") - 1)) ' отделяем левую часть: минимальное значение
-        ii7 = CStr(Mid(ii6, InStr(ii6, "^") + 1, Len(ii6))) 'нарезка от метки "^"
-        ii3 = CStr(Mid(ii7, 1, InStr(ii7, "^") - 1)) ' отделяем левую часть: максимальное значение
-        ii6 = CStr(Mid(ii7, InStr(ii7, "^") + 1, Len(ii7))) ' нарезка от метки "^"
-        ii4 = CStr(Mid(ii6, 1, InStr(ii6, "^") - 1)) 'отделяем левую часть: тип входных данных
-        ii7 = CStr(Mid(ii6, InStr(ii6, "^") + 1, Len(ii6))) ' нарезка от метки "^"
-        ii5 = CStr(Mid(ii7, 1, InStr(ii7, "^") - 1)) ' отделяем левую часть
-        ii6 = CStr(Mid(ii7, InStr(ii7, "^") + 1, Len(ii7))) ' нарезка от метки "^"
-        ii8 = CStr(Mid(ii6, 1, Len(ii6))) ' номер команды
+        ii6 = Mid(KonsolTD(i), InStr(KonsolTD(i), "^") + 1, Len(KonsolTD(i))) ' нарезка от метки "^"
+        ii2 = Mid(ii6, 1, InStr(ii6, "^") - 1) ' отделяем левую часть: минимальное значение
+        ii7 = Mid(ii6, InStr(ii6, "^") + 1, Len(ii6)) 'нарезка от метки "^"
+        ii3 = Mid(ii7, 1, InStr(ii7, "^") - 1) ' отделяем левую часть: максимальное значение
+        ii6 = Mid(ii7, InStr(ii7, "^") + 1, Len(ii7)) ' нарезка от метки "^"
+        ii4 = Mid(ii6, 1, InStr(ii6, "^") - 1) 'отделяем левую часть: тип входных данных
+        ii7 = Mid(ii6, InStr(ii6, "^") + 1, Len(ii6)) ' нарезка от метки "^"
+        ii5 = Mid(ii7, 1, InStr(ii7, "^") - 1) ' отделяем левую часть
+        ii6 = Mid(ii7, InStr(ii7, "^") + 1, Len(ii7)) ' нарезка от метки "^"
+        ii8 = Mid(ii6, 1, Len(ii6)) ' номер команды
 
         If My.Computer.FileSystem.FileExists(TextBox22.Text & "\user.ltx") = True Then
             'проверяем наличие отдельного файла user.ltx для определения значений по умолчанию

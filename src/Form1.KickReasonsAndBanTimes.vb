@@ -202,8 +202,8 @@ check:  one = mapip
         Dim v = LTrim(Str(NumericUpDown13.Value)) + "лет. " + LTrim(Str(NumericUpDown16.Value)) + "мес. " + LTrim(Str(NumericUpDown14.Value)) + "дн. " + LTrim(Str(NumericUpDown15.Value)) + "час. " + LTrim(Str(NumericUpDown18.Value)) + "мин."
         ' The selected entry is replaced in place and reselected, because removing it clears the
         ' selection.
-        ComboBox4.Items.RemoveAt((dex))
-        ComboBox4.Items.Insert((dex), (v))
+        ComboBox4.Items.RemoveAt(dex)
+        ComboBox4.Items.Insert(dex, v)
         ' The +1 follows from fultime being 1-based.
         fultime(dex + 1) = GetDate(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
         ComboBox4.SelectedIndex = dex
@@ -216,8 +216,8 @@ check:  one = mapip
         If ComboBox4.SelectedIndex < 0 Then Exit Sub
         Dim dex = ComboBox4.SelectedIndex
         Dim v = LTrim(Str(NumericUpDown13.Value)) + "лет. " + LTrim(Str(NumericUpDown16.Value)) + "мес. " + LTrim(Str(NumericUpDown14.Value)) + "дн. " + LTrim(Str(NumericUpDown15.Value)) + "час. " + LTrim(Str(NumericUpDown18.Value)) + "мин."
-        ComboBox4.Items.RemoveAt((dex))
-        ComboBox4.Items.Insert((dex), (v))
+        ComboBox4.Items.RemoveAt(dex)
+        ComboBox4.Items.Insert(dex, v)
         fultime(dex + 1) = GetDate(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
         ComboBox4.SelectedIndex = dex
     End Sub

@@ -24,14 +24,14 @@ Partial Public Class Form1
             Dim x As Object = LCase(Line)
             ' Only launch-command lines are parsed. Each one reruns this whole block, including
             ' the radmin read and bat().
-            If CBool(InStr(x, "dedicated\xrengine.exe -i")) Then
+            If InStr(x, "dedicated\xrengine.exe -i") Then
                 CheckBox1.Checked = True
                 sound = ""
-                If CBool(InStr(x, "-nosound")) Then
+                If InStr(x, "-nosound") Then
                     CheckBox1.Checked = False
                     sound = "-nosound"
                 End If
-                If CBool(InStr(x, "battleye=1/")) Then
+                If InStr(x, "battleye=1/") Then
                     CheckBox2.Checked = True
                     battleye = "battleye=1/"
                 Else
@@ -39,32 +39,32 @@ Partial Public Class Form1
                 End If
                 ' If neither public=0 nor public=1 is present, CheckBox3 and internetserv keep
                 ' their earlier values.
-                If CBool(InStr(x, "public=0")) Then
+                If InStr(x, "public=0") Then
                     CheckBox3.Checked = False
                     internetserv = "public=0"
                 End If
-                If CBool(InStr(x, "public=1")) Then
+                If InStr(x, "public=1") Then
                     CheckBox3.Checked = True
                     internetserv = "public=1"
                 End If
                 ' CheckBox24 is usable only when actret= is present, and any value but 0 counts as
                 ' 1.
                 CheckBox24.Enabled = False
-                If CBool(InStr(x, "actret=")) Then
+                If InStr(x, "actret=") Then
                     CheckBox24.Enabled = True
-                    If CBool(InStr(x, "actret=0")) Then
+                    If InStr(x, "actret=0") Then
                         CheckBox24.Checked = False : actret = "actret=0"
                     Else : CheckBox24.Checked = True : actret = "actret=1"
                     End If
                 End If
-                If CBool(InStr(x, "-start server(")) Then
+                If InStr(x, "-start server(") Then
                     ' 14 is the length of "-start server(". A "/" must follow the map, or Mid gets
                     ' a negative length and throws.
                     a = Mid(Line, InStr(x, "-start server(") + 14, Len(x))
                     map = Mid(a, 1, InStr(a, "/") - 1)
                     ComboBox1.SelectedItem = map
                 End If
-                If CBool(InStr(x, "hname=")) Then
+                If InStr(x, "hname=") Then
                     a = Mid(Line, InStr(x, "hname="), Len(x))
                     hname = Mid(a, 1, InStr(a, "/") - 1)
                     ' hname keeps its "hname=" prefix; starting at 7 drops those 6 characters for
@@ -73,33 +73,33 @@ Partial Public Class Form1
                 End If
                 ' psw is cleared on each line, so a line without psw= leaves it empty.
                 psw = ""
-                If CBool(InStr(x, "psw=")) Then
+                If InStr(x, "psw=") Then
                     a = Mid(Line, InStr(x, "psw="), Len(x))
                     psw = Mid(a, 1, InStr(a, "/") - 1)
                     ' Starting at 5 drops the 4 characters of "psw=".
                     TextBox3.Text = Mid(psw, 5, Len(psw))
                 End If
-                If CBool(InStr(x, "/name=")) Then
+                If InStr(x, "/name=") Then
                     a = Mid(Line, InStr(x, "/name=") + 6, Len(x))
                     ' This takes the rest of the line minus its last character, so the name must
                     ' come last with one closing character, e.g. "/name=admin)" gives "admin".
                     nick = Mid(a, 1, Len(a) - 1)
                     Form6.TextBox2.Text = nick
                 End If
-                If CBool(InStr(x, "warmup=")) Then
+                If InStr(x, "warmup=") Then
                     ' The file holds seconds and the control holds minutes. Int drops the
                     ' remainder, so warmup=150 shows 2 and is rebuilt as "warmup=120".
                     NumericUpDown11.Value = Int(Val(Mid(x, InStr(x, "warmup=") + 7, Len(x))) / 60)
                     warmup = "warmup=" & LTrim(Str(NumericUpDown11.Value * 60))
                 End If
-                If CBool(InStr(x, "maxplayers=")) Then
+                If InStr(x, "maxplayers=") Then
                     ' Val stops at the next "/", so "maxplayers=16/" gives 16. A value outside the
                     ' track bar's range throws.
                     TrackBar1.Value = Val(Mid(x, InStr(x, "maxplayers=") + 11, Len(x)))
                     GroupBox5.Text = "Количество игроков " & LTrim(Str(TrackBar1.Value))
                     maxplayers = "maxplayers=" & LTrim(Str(TrackBar1.Value))
                 End If
-                If CBool(InStr(x, "estime=")) Then
+                If InStr(x, "estime=") Then
                     NumericUpDown1.Value = Val(Mid(x, InStr(x, "estime=") + 7, Len(x)))
                     a = LTrim(Str(NumericUpDown1.Value))
                     ' Minutes start after the colon that follows "estime=". For example,
@@ -109,7 +109,7 @@ Partial Public Class Form1
                     If Len(b) = 1 Then b = "0" + b 'и добавляем сюда 0
                     timemap = "estime=" + a + ":" + b
                 End If
-                If CBool(InStr(x, "etimef=")) Then
+                If InStr(x, "etimef=") Then
                     TrackBar3.Value = Int(Val(Mid(x, InStr(x, "etimef=") + 7, Len(x))))
                     GroupBox2.Text = "Время суток. Изменение*" + LTrim(Str(TrackBar3.Value))
                     ' Int drops the fraction, so etimef=2.5 is rebuilt as "etimef=2.0".
@@ -117,16 +117,16 @@ Partial Public Class Form1
                 End If
                 ' Cleared per line, so dmgblock is dropped when the key is absent.
                 dmgblock = ""
-                If CBool(InStr(x, "dmgblock=")) Then
+                If InStr(x, "dmgblock=") Then
                     NumericUpDown12.Value = Int(Val(Mid(x, InStr(x, "dmgblock=") + 9, Len(x))))
                     dmgblock = "dmgblock=" & LTrim(Str(NumericUpDown12.Value))
                 End If
-                If CBool(InStr(x, "client(")) Then
+                If InStr(x, "client(") Then
                     a = Mid(Line, InStr(x, "client(") + 7, Len(x))
                     localhost = Mid(a, 1, InStr(a, "/") - 1)
                     Form6.TextBox1.Text = localhost
                 End If
-                If CBool(InStr(x, "ffire=")) Then
+                If InStr(x, "ffire=") Then
                     ' ffire is a fraction scaled by 10 for the track bar and by 100 for the label,
                     ' so 0.5 gives 5 and "50%". Int truncates, so 0.75 becomes 7.
                     TrackBar7.Value = Int(Val(Mid(x, InStr(x, "ffire=") + 6, Len(x))) * 10)
@@ -138,12 +138,12 @@ Partial Public Class Form1
                     If TrackBar7.Value = 20 Then ffire = "2.0"
                     ffire = "ffire=" + ffire
                 End If
-                If CBool(InStr(x, "anum=")) Then
+                If InStr(x, "anum=") Then
                     TrackBar9.Value = Val(Mid(x, InStr(x, "anum=") + 5, Len(x)))
                     GroupBox18.Text = "Количество артеф. " & LTrim(Str(TrackBar9.Value))
                     anum = "anum=" & LTrim(Str(TrackBar9.Value))
                 End If
-                If CBool(InStr(x, "artrettime=")) Then
+                If InStr(x, "artrettime=") Then
                     ' The maximum is raised to 300 before assigning, so an artrettime up to 300
                     ' fits.
                     TrackBar10.Maximum = 300
@@ -156,7 +156,7 @@ Partial Public Class Form1
                         artrettime = "artrettime=0"
                     End If
                 End If
-                If CBool(InStr(x, "astime=")) Then
+                If InStr(x, "astime=") Then
                     ' astime shares TrackBar10, GroupBox19 and artrettime with artrettime=, and it
                     ' is read second, so it wins. The value is held to 180 before the maximum
                     ' shrinks, and an astime above 180 makes the Value setter throw.
@@ -171,44 +171,44 @@ Partial Public Class Form1
                         artrettime = "astime=0"
                     End If
                 End If
-                If CBool(InStr(x, "fraglimit=")) Then
+                If InStr(x, "fraglimit=") Then
                     NumericUpDown3.Value = Val(Mid(x, InStr(x, "fraglimit=") + 10, Len(x)))
                     fraglimit = "fraglimit=" & LTrim(Str(NumericUpDown3.Value))
                 End If
-                If CBool(InStr(x, "portsv=")) Then
+                If InStr(x, "portsv=") Then
                     a = Val(Mid(x, InStr(x, "portsv=") + 7, Len(x)))
                     ' A value of 1 or less, including a missing number, falls back to 5445.
                     If a > 1 Then Form6.NumericUpDown1.Value = a : portsv = "portsv=" + LTrim(Str(a)) Else Form6.NumericUpDown1.Value = 5445 : portsv = "portsv=5445"
                 End If
-                If CBool(InStr(x, "portgs=")) Then
+                If InStr(x, "portgs=") Then
                     a = Val(Mid(x, InStr(x, "portgs=") + 7, Len(x)))
                     ' A port of 1 or less here switches off the other two port fields and clears
                     ' portsv and portcl. Because portcl= is parsed after this, a portcl key later
                     ' in the line still rebuilds portcl.
                     If a > 1 Then Form6.NumericUpDown2.Value = a : portgs = "portgs=" + LTrim(Str(a)) Else Form6.NumericUpDown1.Enabled = False : Form6.NumericUpDown3.Enabled = False : portcl = "" : portsv = "" : portgs = "portgs=-1" : Form6.NumericUpDown2.Value = -1
                 End If
-                If CBool(InStr(x, "portcl=")) Then
+                If InStr(x, "portcl=") Then
                     a = Val(Mid(x, InStr(x, "portcl=") + 7, Len(x)))
                     If a > 1 Then Form6.NumericUpDown3.Value = a : portcl = "portcl=" + LTrim(Str(a)) Else Form6.NumericUpDown3.Value = 5447 : portcl = "portcl=5447"
                 End If
-                If CBool(InStr(x, "timelimit=")) Then
+                If InStr(x, "timelimit=") Then
                     NumericUpDown4.Value = Val(Mid(x, InStr(x, "timelimit=") + 10, Len(x)))
                     timelimit = "timelimit=" & LTrim(Str(NumericUpDown4.Value))
                 End If
-                If CBool(InStr(x, "vote=")) Then Golosovanie(Val(Mid(x, InStr(x, "vote=") + 5, Len(x))))
+                If InStr(x, "vote=") Then Golosovanie(Val(Mid(x, InStr(x, "vote=") + 5, Len(x))))
                 ' These are cleared before spectrmds= is checked, so each launch line starts from
                 ' off.
                 CheckBox7.Checked = False : CheckBox8.Checked = False : CheckBox9.Checked = False : CheckBox10.Checked = False : CheckBox11.Checked = False
                 spectrmds = ""
-                If CBool(InStr(x, "spectrmds=")) Then RezimNabludatelay(Val(Mid(x, InStr(x, "spectrmds=") + 10, Len(x))))
+                If InStr(x, "spectrmds=") Then RezimNabludatelay(Val(Mid(x, InStr(x, "spectrmds=") + 10, Len(x))))
                 loadTimMatch(x)
                 ' "/tdm/" does not contain "/dm/", so these tests don't overlap. If several modes
                 ' appear, the last one checked wins.
-                If CBool(InStr(x, "/tdm/")) Then RadioButton1.Checked = True
-                If CBool(InStr(x, "/dm/")) Then RadioButton2.Checked = True
-                If CBool(InStr(x, "/cta/")) Then RadioButton3.Checked = True
-                If CBool(InStr(x, "/ah/")) Then RadioButton4.Checked = True
-                If CBool(InStr(x, "frcrspwn=")) Then
+                If InStr(x, "/tdm/") Then RadioButton1.Checked = True
+                If InStr(x, "/dm/") Then RadioButton2.Checked = True
+                If InStr(x, "/cta/") Then RadioButton3.Checked = True
+                If InStr(x, "/ah/") Then RadioButton4.Checked = True
+                If InStr(x, "frcrspwn=") Then
                     TrackBar6.Value = Val(Mid(x, InStr(x, "frcrspwn=") + 9, Len(x)))
                     If TrackBar6.Value > 0 Then GroupBox12.Text = "Рождать через " & LTrim(Str(TrackBar6.Value)) & " с."
                     ' The delay is stored only for TDM and DM, which is why the mode buttons are
@@ -221,7 +221,7 @@ Partial Public Class Form1
                 End If
                 ' reinf shares TrackBar6 and frcrspwn and is read after frcrspwn=, so it wins.
                 ' Here -1 is kept as its own setting.
-                If CBool(InStr(x, "reinf=")) Then
+                If InStr(x, "reinf=") Then
                     TrackBar6.Value = Val(Mid(x, InStr(x, "reinf=") + 6, Len(x)))
                     frcrspwn = "reinf=" & LTrim(Str(TrackBar6.Value))
                     If TrackBar6.Value = 0 Then GroupBox12.Text = "Не возрождать" : frcrspwn = "reinf=0"

@@ -140,12 +140,12 @@ Partial Public Class Form1
                     ' Only the first 255 characters are read and lowercased. The key and the
                     ' carriage return ending its value must fall within them, or the map name
                     ' itself is returned.
-                    desc$ = LCase(InputString((12), 255))
+                    desc$ = LCase(InputString(12, 255))
                     Mymp$ = Mid(desc$, InStr(desc$, "level_name = ") + 13, Len(desc$))
                     dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
                     If dir$ = "" Or InStr(desc$, "level_name = ") = 0 Then dir$ = a
                 Case "ver"
-                    desc$ = LCase(InputString((12), 255))
+                    desc$ = LCase(InputString(12, 255))
                     Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
                     dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
                     If dir$ = "" Or InStr(desc$, "level_ver = ") = 0 Then dir$ = "1.0"
@@ -162,7 +162,7 @@ Partial Public Class Form1
                     Case "name"
                         dir$ = a
                     Case "ver"
-                        desc$ = LCase(InputString((12), 255))
+                        desc$ = LCase(InputString(12, 255))
                         Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
                         dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
                         If dir$ = "" Then dir$ = "1.0"

@@ -128,7 +128,7 @@ Partial Public Class Form1
         ' command. The working directory is set first so the relative ..\fsgame.ltx resolves.
         If My.Computer.FileSystem.FileExists(TextBox8.Text) Then
             My.Computer.FileSystem.CurrentDirectory = TextBox5.Text
-            ProcessGame = Shell(rez, 1)
+            ProcessGame = Shell(rez, AppWinStyle.NormalFocus)
         End If
         ' Without the TextBox8 path nothing was started, and the state stays as it is.
         If Err.Number <> 0 Then
@@ -149,8 +149,8 @@ Partial Public Class Form1
             SaveIniKontroler()
             ' Replaces the last four characters with ".ini", so "server.cfg" becomes "server.ini".
             ' obrp keeps only the file name.
-            obpr = Microsoft.VisualBasic.Mid(TextBox7.Text, 1, Microsoft.VisualBasic.Len(TextBox7.Text) - 4) & ".ini"
-            obrp = My.Computer.FileSystem.GetName((Microsoft.VisualBasic.Mid(TextBox7.Text, 1, Microsoft.VisualBasic.Len(TextBox7.Text) - 4) & ".ini"))
+            obpr = Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini"
+            obrp = My.Computer.FileSystem.GetName(Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini")
         End If
         SaveBat()
         sr = TextBox22.Text & "\all_server_settings.ltx"

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Drawing.Image
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -76,7 +75,7 @@ Partial Public Class Form1
                         strs = TextBox22.Text & "\screenshotsAll"
                         ' The folder name is today's date in the current culture's format. Files
                         ' with the same name already there are overwritten.
-                        strs2 = TextBox22.Text & "\screenshotsAll\" & CStr(Today)
+                        strs2 = TextBox22.Text & "\screenshotsAll\" & Today
 
                         If My.Computer.FileSystem.DirectoryExists(strs) = False Then My.Computer.FileSystem.CreateDirectory(strs)
 
@@ -156,7 +155,6 @@ Partial Public Class Form1
 
 
                     Case 2
-                        Dim obj As Object
                         Process.GetProcessById(ProcessUser).Dispose()
 
                         Process.GetProcessById(ProcessUser).Kill()
@@ -166,7 +164,7 @@ Partial Public Class Form1
                         ' Shell returns the launcher's ID, not the server's, so the server is then
                         ' found by scanning for dedicated\xrEngine.exe. Shell waits up to two
                         ' seconds for the launcher, so the server it starts is there for the scan.
-                        obj = Shell(TextBox7.Text & " /wait " & TextBox1.Text, AppWinStyle.NormalFocus, True, 2000)
+                        Shell(TextBox7.Text & " /wait " & TextBox1.Text, AppWinStyle.NormalFocus, True, 2000)
 
                         Dim Proccesses() As Process = Process.GetProcesses
 
@@ -293,10 +291,9 @@ Partial Public Class Form1
         ' TextBox5.
         My.Computer.FileSystem.CurrentDirectory = TextBox5.Text
 
-        Dim obj As Object
         ' The launcher starts the server a moment later; Shell waits up to two seconds for it, so
         ' the scan below finds the server.
-        obj = Shell(TextBox7.Text & " /wait " & TextBox1.Text, AppWinStyle.NormalFocus, True, 2000)
+        Shell(TextBox7.Text & " /wait " & TextBox1.Text, AppWinStyle.NormalFocus, True, 2000)
 
         Dim proccesses() As Process = Process.GetProcesses
         Dim i
@@ -536,12 +533,10 @@ Partial Public Class Form1
 
     Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
 
-        Dim mX = Me.Left + (Me.Width / 2), mY = Me.Top + (Me.Height / 2)
+        Form3.Left = Me.Left + 30
+        Form3.Top = Me.Top + 100
 
-        Global.WindowsApplication6.My.MyProject.Forms.Form3.Left = Me.Left + 30
-        Global.WindowsApplication6.My.MyProject.Forms.Form3.Top = Me.Top + 100
-
-        Global.WindowsApplication6.My.MyProject.Forms.Form3.Visible = True
+        Form3.Visible = True
     End Sub
 
 End Class

@@ -22,13 +22,12 @@ Partial Public Class Form1
         KolvoIgrog = -1
         While Not EOF(22)
             stroka = LineInput(22)
-            ' InStr returns 0 when the key is missing, and False converts to 0. The value starts
-            ' two characters after "=", which assumes one space follows it.
-            If InStr(LCase(stroka), LCase("online_time_sec")) <> False Then RoundOnlineTime = Val(Mid(stroka, InStr(stroka, "=") + 2, Len(stroka)))
-            If InStr(LCase(stroka), LCase("round_time_sec")) <> False Then RoundTime = Val(Mid(stroka, InStr(stroka, "=") + 2, Len(stroka)))
-            If InStr(LCase(stroka), LCase("players_total_cnt")) <> False Then Kolvo = Val(Mid(stroka, InStr(stroka, "=") + 2, Len(stroka)))
+            ' The value starts two characters after "=", which assumes one space follows it.
+            If InStr(LCase(stroka), LCase("online_time_sec")) <> 0 Then RoundOnlineTime = Val(Mid(stroka, InStr(stroka, "=") + 2, Len(stroka)))
+            If InStr(LCase(stroka), LCase("round_time_sec")) <> 0 Then RoundTime = Val(Mid(stroka, InStr(stroka, "=") + 2, Len(stroka)))
+            If InStr(LCase(stroka), LCase("players_total_cnt")) <> 0 Then Kolvo = Val(Mid(stroka, InStr(stroka, "=") + 2, Len(stroka)))
 
-            If InStr(LCase(stroka), LCase("[player_")) <> False Then
+            If InStr(LCase(stroka), LCase("[player_")) <> 0 Then
                 ' The header is assumed to start the line, so column 9 follows "[player_" and Val
                 ' stops at the closing bracket: "[player_3]" gives 3.
                 IgrogNomer = Val(Mid(stroka, 9, Len(stroka)))
