@@ -1,12 +1,12 @@
 Public Class Form2
-    Dim cit
-    Dim formSit
+    Dim frameHeight
+    Dim frameWidth
     ''' <summary>
     ''' Layout is redone and the image reloaded every time the window is activated, not only on
     ''' resize.
     ''' </summary>
     Private Sub Form2_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        cit = 38: formSit = 16
+        frameHeight = 38: frameWidth = 16
         Me.SizeFromClientSize(Me.Size)
 
 if Form1.CheckBox33.Checked=True Then
@@ -20,12 +20,12 @@ end if
         PictureBox1.Left = 0
         PictureBox1.Top = 0
         ' For a 556 by 458 window the picture gets 540 by 378 and the buttons sit at top 380.
-        PictureBox1.Width = Me.Size.Width - (formSit)
+        PictureBox1.Width = Me.Size.Width - frameWidth
         PictureBox1.Height = Me.Size.Height - 40 - Button1.Height
         Button1.Left = 0
         Button2.Left = (Me.Size.Width - 2) / 2
-        Button1.Top = Me.Size.Height - cit - Button1.Height
-        Button2.Top = Me.Size.Height - cit - Button1.Height
+        Button1.Top = Me.Size.Height - frameHeight - Button1.Height
+        Button2.Top = Me.Size.Height - frameHeight - Button1.Height
         Button1.Left = 0
         ' Division gives a Double that is rounded on assignment, so a picture width of 541 gives
         ' 270.
@@ -64,12 +64,12 @@ picLoad()
         Button2.Height = 40
         PictureBox1.Left = 0
         PictureBox1.Top = 0
-        PictureBox1.Width = Me.Size.Width - (formSit)
+        PictureBox1.Width = Me.Size.Width - frameWidth
         PictureBox1.Height = Me.Size.Height - 40 - Button1.Height
         Button1.Left = 0
         Button2.Left = (Me.Size.Width - 2) / 2
-        Button1.Top = Me.Size.Height - cit - Button1.Height
-        Button2.Top = Me.Size.Height - cit - Button1.Height
+        Button1.Top = Me.Size.Height - frameHeight - Button1.Height
+        Button2.Top = Me.Size.Height - frameHeight - Button1.Height
         Button1.Left = 0
         Button2.Left = PictureBox1.Width / 2
         Button1.Width = PictureBox1.Width / 2
@@ -105,13 +105,13 @@ picLoad()
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
 
-        Form1.Pitter -= 1
+        Form1.PictureIndex -= 1
         Form1.LoadSkreen()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Form1.Pitter += 1
+        Form1.PictureIndex += 1
         Form1.LoadSkreen()
     End Sub
 

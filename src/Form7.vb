@@ -39,13 +39,13 @@ Public Class Form7
     End Sub
    
     ''' <summary>
-    ''' Clears the weapon list and resets bpload to 0, so the next loaddamp pass collects this
-    ''' player's weapon names from scratch.
+    ''' Clears the weapon list and resets weaponsListed to 0, so the next loaddamp pass collects
+    ''' this player's weapon names from scratch.
     ''' </summary>
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
         ComboBox1.SelectedItem = ""
         ComboBox1.Items.Clear()
-        bpload = 0
+        weaponsListed = 0
         loaddamp()
     End Sub
 
@@ -63,14 +63,14 @@ Public Class Form7
         Dim distparam = LTrim(RTrim(Mid(pushka, 8, Len(pushka))))
 
 
-        ' With bpload = 0, each weapon name is added to ComboBox1 once. With bpload = 1, an empty
+        ' With weaponsListed = 0, each weapon name is added to ComboBox1 once. At 1, an empty
         ' selection shows every weapon and any other selection skips the other weapons.
-        If bpload = 1 And ComboBox1.SelectedItem = "" Then
+        If weaponsListed = 1 And ComboBox1.SelectedItem = "" Then
         Else
-            If bpload = 1 And ComboBox1.SelectedItem <> distparam Then
+            If weaponsListed = 1 And ComboBox1.SelectedItem <> distparam Then
                 Exit Sub
             Else
-                If bpload = 0 Then
+                If weaponsListed = 0 Then
                     If Not ComboBox1.Items.Contains(distparam) = True Then
                         ComboBox1.Items.Add(distparam)
                     End If
@@ -79,13 +79,13 @@ Public Class Form7
         End If
 
 
-        For Zee As Object = 0 To ret
+        For hitNo As Object = 0 To ret
             ' A deadly line containing "on" marks a kill and "off" marks a wound. The label stays
             ' "--------" until a hit sets it.
-            If InStr(hit(Zee, 2), "deadly") <> 0 And InStr(hit(Zee, 2), "on") <> 0 Then
+            If InStr(hit(hitNo, 2), "deadly") <> 0 And InStr(hit(hitNo, 2), "on") <> 0 Then
                 weapon_wpn_killed = "Убил"
             End If
-            If InStr(hit(Zee, 2), "deadly") <> 0 And InStr(hit(Zee, 2), "off") <> 0 Then
+            If InStr(hit(hitNo, 2), "deadly") <> 0 And InStr(hit(hitNo, 2), "off") <> 0 Then
                 weapon_wpn_killed = "Ранил"
             End If
 
@@ -103,9 +103,9 @@ Public Class Form7
             ListBox1.Items.Add(" ")
             ' The bone name is the value taken from its seventh character onward, lowercased and
             ' turned into a body part by telos.
-            ListBox1.Items.Add(weapon_wpn_killed + " '" + LTrim(RTrim(Mid(hit(Zee, 3), InStr(hit(Zee, 3), "=") + 2))) + "' из '" + distparam + "' в " + telos(LCase(Mid(LTrim(RTrim(Mid(hit(Zee, 1), InStr(hit(Zee, 1), "=") + 2))), 7, Len(LTrim(RTrim(Mid(hit(Zee, 1), InStr(hit(Zee, 1), "=") + 2))))))))
-            Dim targetCoords = LTrim(RTrim(Mid(hit(Zee, 4), (InStr(hit(Zee, 4), "=") + 2))))
-            Dim playerCoords = LTrim(RTrim(Mid(hit(Zee, 5), (InStr(hit(Zee, 4), "=") + 2))))
+            ListBox1.Items.Add(weapon_wpn_killed + " '" + LTrim(RTrim(Mid(hit(hitNo, 3), InStr(hit(hitNo, 3), "=") + 2))) + "' из '" + distparam + "' в " + telos(LCase(Mid(LTrim(RTrim(Mid(hit(hitNo, 1), InStr(hit(hitNo, 1), "=") + 2))), 7, Len(LTrim(RTrim(Mid(hit(hitNo, 1), InStr(hit(hitNo, 1), "=") + 2))))))))
+            Dim targetCoords = LTrim(RTrim(Mid(hit(hitNo, 4), (InStr(hit(hitNo, 4), "=") + 2))))
+            Dim playerCoords = LTrim(RTrim(Mid(hit(hitNo, 5), (InStr(hit(hitNo, 4), "=") + 2))))
 
             If CheckBox2.Checked = True Then
                 ' x0, y0 and x1 are the first, second and last comma-separated numbers of the
@@ -179,129 +179,129 @@ Public Class Form7
     ''' ключицу".
     ''' </summary>
     Public Function telos(ByVal boneName)
-        Dim who = 0, ito
+        Dim sideOnly = 0, ito
         If InStr(boneName, "l_") <> 0 Then
             ito = "левую "
-            who = 1
+            sideOnly = 1
         End If
         If InStr(boneName, "r_") <> 0 Then
             ito = "правую "
-            who = 1
+            sideOnly = 1
         End If
         If InStr(boneName, "thigh") <> 0 Then
             ito = "бедро"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "l_thigh") <> 0 Then
             ito = "левое бедро"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "r_thigh") <> 0 Then
             ito = "правое бедро"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "head") <> 0 Then
             ito = ito + "голову"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "neck") <> 0 Then
             ito = ito + "шею"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "spine") <> 0 Then
             ito = ito + "спину"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "clavicle") <> 0 Then
             ito = ito + "ключицу"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "calf") <> 0 Then
             ito = ito + "икру"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "pelvis") <> 0 Then
             ito = ito + "таз"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "arm") <> 0 Then
             ito = ito + "руку"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "forearm") <> 0 Then
             ito = "предплечье"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "l_forearm") <> 0 Then
             ito = "левое предплечье"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "r_forearm") <> 0 Then
             ito = "правое предплечье"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "finger") <> 0 Then
             ito = "палец руки"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "l_finger") <> 0 Then
             ito = "палец на левой руке"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "r_finger") <> 0 Then
             ito = "палец на правой руке"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "toe") <> 0 Then
             ito = "палец ноги"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "l_toe") <> 0 Then
             ito = "палец на левой ноге"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "r_toe") <> 0 Then
             ito = "палец на правой ноге"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "hand") <> 0 Then
             ito = "кисть"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "l_hand") <> 0 Then
             ito = "левую кисть"
 
-            who = 0
+            sideOnly = 0
         End If
         If InStr(boneName, "r_hand") <> 0 Then
             ito = "правую кисть"
 
-            who = 0
+            sideOnly = 0
         End If
-        ' who = 1 means only a side prefix matched. The side word is then joined to the name minus
-        ' its first two characters, so "l_foo" gives "левую foo". A name with no match is returned
-        ' unchanged.
-        If ito <> "" And who = 1 Then
+        ' sideOnly = 1 means only a side prefix matched. The side word is then joined to the name
+        ' minus its first two characters, so "l_foo" gives "левую foo". A name with no match is
+        ' returned unchanged.
+        If ito <> "" And sideOnly = 1 Then
             Return ito + Mid(boneName, 3, Len(boneName))
         ElseIf ito = "" Then
             Return boneName
@@ -323,7 +323,7 @@ Public Class Form7
         If ListBox2.SelectedIndex < 0 Then Exit Sub
         On Error Resume Next
         Dim i As Object
-        Dim countline = 0
+        Dim section = 0
         Dim vibor = LTrim(RTrim(Str(Val(Mid(ListBox2.SelectedItem, 1, InStr(ListBox2.SelectedItem, ":") - 1)))))
 
         ListBox1.Items.Clear()
@@ -331,31 +331,31 @@ Public Class Form7
         Dim NameOfLine1, NameOfLine2, ValueOfLine2
         Dim uron = 0
         Dim zi = 0
-        ' countline is 1 inside this player's weapon sections, 2 inside this player's own section,
+        ' section is 1 inside this player's weapon sections, 2 inside this player's own section,
         ' and 0 elsewhere. Each header kind first resets it to 0 and then sets it if the number
         ' matches. The trailing "_wpn" and "]" keep player 1 from matching player 12.
         While EOF(20) = False
             NameOfLine2 = LineInput(20)
             NameOfLine1 = LCase(NameOfLine2)
             If InStr(NameOfLine1, "[wpn_usage_player_") <> 0 Then
-                countline = 0
+                section = 0
             End If
             If InStr(NameOfLine1, "[wpn_usage_player_" + vibor + "_wpn") <> 0 Then
-                countline = 1
+                section = 1
             Else
                 If InStr(NameOfLine1, "[player_") <> 0 Then
-                    countline = 0
+                    section = 0
                 End If
                 If InStr(NameOfLine1, "[player_" + vibor + "]") <> 0 Then
-                    countline = 2
+                    section = 2
                 Else
                     If InStr(NameOfLine1, "_player_") <> 0 Then
-                        countline = 0
+                        section = 0
                     End If
                     If InStr(NameOfLine1, "_player_" + vibor + "]") <> 0 Then
-                        countline = 2
+                        section = 2
                     Else
-                        If countline = 2 Then
+                        If section = 2 Then
                             If InStr(NameOfLine1, "=") <> 0 Then
                                 ' Builds "key value" so that the substring tests below see both
                                 ' parts. The value is taken two characters after "=".
@@ -373,10 +373,10 @@ Public Class Form7
                                 i = "Хеш-код " + LTrim(RTrim(Mid(NameOfLine2, InStr(NameOfLine2, "=") + 2, Len(NameOfLine2))))
                             End If
                             If InStr(i, "rank") <> 0 Then
-                                Dim GoOn = Val(Mid(NameOfLine1, InStr(NameOfLine1, "=") + 2, Len(NameOfLine1)))
+                                Dim rank = Val(Mid(NameOfLine1, InStr(NameOfLine1, "=") + 2, Len(NameOfLine1)))
                                 ' Ranks 0 to 4 are named. Any other value leaves the raw "key
                                 ' value" text.
-                                Select Case GoOn
+                                Select Case rank
                                     Case 0
                                         i = "Ранг 'Новичок'"
                                     Case 1
@@ -418,7 +418,7 @@ Public Class Form7
                             End If
                             ListBox1.Items.Add(i)
                         End If
-                        If countline = 1 Then
+                        If section = 1 Then
                             If InStr(NameOfLine1, "=") <> 0 Then
                                 i = LTrim(RTrim(Mid(NameOfLine1, 1, InStr(NameOfLine1, "=") - 1))) + " "
                                 i = i + LCase(LTrim(RTrim(Mid(NameOfLine1, InStr(NameOfLine1, "=") + 2, Len(NameOfLine1)))))
@@ -473,9 +473,9 @@ Public Class Form7
 
         FileClose(20)
         ' ComboBox1 now holds every weapon name, so later reloads filter by the selection.
-        bpload = 1
+        weaponsListed = 1
     End Sub
-    Dim bpload
+    Dim weaponsListed
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         loaddamp()
     End Sub
