@@ -25,7 +25,7 @@ Partial Public Class Form1
             ComboBox4.Items.RemoveAt(a)
             ComboBox4.Items.Insert(a, s)
             ' fultime is 1-based, so combo index a maps to fultime(a + 1).
-            fultime(a + 1) = GetDate(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
+            fultime(a + 1) = ToMinutes(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
             ' Setting the index again raises SelectedIndexChanged, which reloads all five spinners
             ' from fultime(a + 1).
             ComboBox4.SelectedIndex = a
@@ -47,7 +47,7 @@ Partial Public Class Form1
             Dim s = LTrim(Str(NumericUpDown13.Value)) & "лет. " & LTrim(Str(NumericUpDown16.Value)) & "мес. " & LTrim(Str(NumericUpDown14.Value)) & "дн. " & LTrim(Str(NumericUpDown15.Value)) & "час. " & LTrim(Str(NumericUpDown18.Value)) & "мин."
             ComboBox4.Items.RemoveAt(a)
             ComboBox4.Items.Insert(a, s)
-            fultime(a + 1) = GetDate(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
+            fultime(a + 1) = ToMinutes(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
             ComboBox4.SelectedIndex = a
         End If
     End Sub
@@ -66,22 +66,22 @@ Partial Public Class Form1
             Dim s = LTrim(Str(NumericUpDown13.Value)) & "лет. " & LTrim(Str(NumericUpDown16.Value)) & "мес. " & LTrim(Str(NumericUpDown14.Value)) & "дн. " & LTrim(Str(NumericUpDown15.Value)) & "час. " & LTrim(Str(NumericUpDown18.Value)) & "мин."
             ComboBox4.Items.RemoveAt(a)
             ComboBox4.Items.Insert(a, s)
-            fultime(a + 1) = GetDate(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
+            fultime(a + 1) = ToMinutes(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
             ComboBox4.SelectedIndex = a
         End If
     End Sub
 
 	Private Sub Button33_Click(sender As System.Object, e As System.EventArgs) Handles Button33.Click
         If ComboBox4.SelectedIndex < 0 Then Exit Sub
-        ' Shifts later entries down over the deleted slot. This reads fultime(haze + 1), so the
-        ' array must reach at least that index.
-        For i = ComboBox4.SelectedIndex + 1 To haze
+        ' Shifts later entries down over the deleted slot. This reads fultime(BanTimeCount + 1), so
+        ' the array must reach at least that index.
+        For i = ComboBox4.SelectedIndex + 1 To BanTimeCount
             fultime(i) = fultime(i + 1)
 
 
         Next
-        ' haze is the entry count and must drop by one for each removed item.
-        haze -= 1
+        ' BanTimeCount is the entry count and must drop by one for each removed item.
+        BanTimeCount -= 1
         ComboBox4.Items.RemoveAt(ComboBox4.SelectedIndex)
 
     End Sub
@@ -90,12 +90,12 @@ Partial Public Class Form1
 	''' Converts to total minutes with 30-day months and 12-month (360-day) years. Example: 1y 2mo
 	''' 3d 4h 5min = 518400 + 86400 + 4320 + 240 + 5 = 609365.
 	''' </summary>
-	Function GetDate(g, m, d, ch, min)
+	Function ToMinutes(g, m, d, ch, min)
 		Return min + ch * 60 + d * 24 * 60 + m * 30 * 24 * 60 + g * 12 * 30 * 24 * 60
 	End Function
 
 	''' <summary>
-	''' Reverses GetDate with the same 30-day and 12-month units. Example: 609365 decodes to 1y 2mo
+	''' Reverses ToMinutes with the same 30-day and 12-month units. Example: 609365 decodes to 1y 2mo
 	''' 3d 4h 5min.
 	''' </summary>
 	Private Sub ComboBox4_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged

@@ -107,18 +107,18 @@ Partial Public Class Form1
 
     Private Sub NumericUpDown6_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown6.ValueChanged
 
-        Dim Glob
+        Dim sep
         If NumericUpDown6.Value < 0 Then
-            Glob = " "
+            sep = " "
         Else
-            Glob = ""
+            sep = ""
         End If
 
         If NumericUpDown6.Enabled = True Then
-            ' Str gives non-negative numbers a leading space and negatives a "-", so Glob adds a
+            ' Str gives non-negative numbers a leading space and negatives a "-", so sep adds a
             ' space only for negatives. Value 5 gives "cmd 5" and value -1 gives "cmd -1". Str
             ' always writes "." as the decimal point.
-            My.Computer.Clipboard.SetText(Koomandskons + Glob + Str(NumericUpDown6.Value))
+            My.Computer.Clipboard.SetText(Koomandskons + sep + Str(NumericUpDown6.Value))
         End If
 
         If ComboBox2.Enabled = True And NumericUpDown6.Enabled = True Then
@@ -132,11 +132,11 @@ Partial Public Class Form1
 
     Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
 
-        Dim Glob
+        Dim sep
         If NumericUpDown6.Value < 0 Then
-            Glob = " "
+            sep = " "
         Else
-            Glob = ""
+            sep = ""
         End If
 
         If ComboBox2.Enabled = True Then
@@ -168,7 +168,7 @@ Partial Public Class Form1
 
             ' When the number is also enabled, this replaces the text copied above, for example
             ' "cmd 5,1".
-            My.Computer.Clipboard.SetText(Koomandskons + Glob + Str(NumericUpDown6.Value) + "," + buffer2)
+            My.Computer.Clipboard.SetText(Koomandskons + sep + Str(NumericUpDown6.Value) + "," + buffer2)
         End If
 
         TextBox15.Text = My.Computer.Clipboard.GetText

@@ -7,78 +7,79 @@ Partial Public Class Form1
     Friend WithEvents CheckBox49 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox58 As System.Windows.Forms.CheckBox
 
-    Dim haze
+    Dim BanTimeCount
     Dim ColorPravila
 
     Public Sub SaveIniKontroler()
-        Dim fereq, tet, ff As Object, kk, a, xxx, xxxxx As Object
+        Dim line, banTimes, ff As Object, kk, a, reasonLine, reason As Object
         ' Both paths come from TextBox7 with its last four characters cut off, so "game.exe"
         ' becomes "game.ini" and "game.xxx". Text shorter than four characters makes Mid fail.
-        Dim kilfile = Mid(Me.TextBox7.Text, 1, Len(Me.TextBox7.Text) - 4) & ".ini"
-        Dim kilfile2 = Mid(Me.TextBox7.Text, 1, Len(Me.TextBox7.Text) - 4) & ".xxx"
+        Dim iniFile = Mid(Me.TextBox7.Text, 1, Len(Me.TextBox7.Text) - 4) & ".ini"
+        Dim newIniFile = Mid(Me.TextBox7.Text, 1, Len(Me.TextBox7.Text) - 4) & ".xxx"
         ' The new settings are written to a separate file, and the original is replaced only after
         ' both files are closed. The original is opened first, so a missing one leaves none open.
-        FileOpen(1, kilfile, OpenMode.Input)
-        FileOpen(2, kilfile2, OpenMode.Output)
+        FileOpen(1, iniFile, OpenMode.Input)
+        FileOpen(2, newIniFile, OpenMode.Output)
 
         Do While Not EOF(1)
-            fereq = LineInput(1)
+            line = LineInput(1)
             ' The match ignores case and finds the key anywhere in the line, not only at its
             ' start.
-            If InStr(LCase(fereq), LCase("ServerRules=")) <> 0 Then
-                fereq = "ServerRules=" + ColorPravila + ServerRules
+            If InStr(LCase(line), LCase("ServerRules=")) <> 0 Then
+                line = "ServerRules=" + ColorPravila + ServerRules
             End If
-            If InStr(LCase(fereq), LCase("InitialMoney=")) <> 0 Then
-                fereq = "InitialMoney=" & LTrim(Str(InitialMoney))
+            If InStr(LCase(line), LCase("InitialMoney=")) <> 0 Then
+                line = "InitialMoney=" & LTrim(Str(InitialMoney))
             End If
-            If InStr(LCase(fereq), LCase("FreezeTime=")) <> 0 Then
-                fereq = "FreezeTime=" & LTrim(Str(FreezeTime))
+            If InStr(LCase(line), LCase("FreezeTime=")) <> 0 Then
+                line = "FreezeTime=" & LTrim(Str(FreezeTime))
             End If
-            If InStr(LCase(fereq), LCase("DisableRename=")) <> 0 Then
-                fereq = "DisableRename=" & LTrim(Str(DisableRename))
+            If InStr(LCase(line), LCase("DisableRename=")) <> 0 Then
+                line = "DisableRename=" & LTrim(Str(DisableRename))
             End If
-            If InStr(LCase(fereq), LCase("AutoCheckEnable=")) <> 0 Then
-                fereq = "AutoCheckEnable=" & LTrim(Str(AutoCheckEnable))
+            If InStr(LCase(line), LCase("AutoCheckEnable=")) <> 0 Then
+                line = "AutoCheckEnable=" & LTrim(Str(AutoCheckEnable))
             End If
-            If InStr(LCase(fereq), LCase("HighlightClients=")) <> 0 Then
-                fereq = "HighlightClients=" & LTrim(Str(HighlightClients))
+            If InStr(LCase(line), LCase("HighlightClients=")) <> 0 Then
+                line = "HighlightClients=" & LTrim(Str(HighlightClients))
             End If
-            If InStr(LCase(fereq), LCase("ForceAntiCheat=")) <> 0 Then
-                fereq = "ForceAntiCheat=" & LTrim(Str(ForceAntiCheat))
+            If InStr(LCase(line), LCase("ForceAntiCheat=")) <> 0 Then
+                line = "ForceAntiCheat=" & LTrim(Str(ForceAntiCheat))
             End If
-            If InStr(LCase(fereq), LCase("ActivateRules=")) <> 0 Then
-                fereq = "ActivateRules=" & LTrim(Str(ActivateRules))
+            If InStr(LCase(line), LCase("ActivateRules=")) <> 0 Then
+                line = "ActivateRules=" & LTrim(Str(ActivateRules))
             End If
-            If InStr(LCase(fereq), LCase("StrongSync=")) <> 0 Then
-                fereq = "StrongSync=" & LTrim(Str(StrongSync))
+            If InStr(LCase(line), LCase("StrongSync=")) <> 0 Then
+                line = "StrongSync=" & LTrim(Str(StrongSync))
             End If
-            If InStr(LCase(fereq), LCase("DenyObject=")) <> 0 Then
+            If InStr(LCase(line), LCase("DenyObject=")) <> 0 Then
                 ' Drops the first and last characters, so "[a,b]" is written as "a,b". DenyObject
                 ' needs at least two characters.
-                fereq = "DenyObject=" & Mid(DenyObject, 2, Len(DenyObject) - 2)
+                line = "DenyObject=" & Mid(DenyObject, 2, Len(DenyObject) - 2)
             End If
-            If InStr(LCase(fereq), LCase("SetTimeBan=")) <> 0 Then
-                tet = ""
-                ' Joins fultime(1) to fultime(haze) with slashes, so 60 and 120 give "60/120".
-                ' Index 0 is not used.
-                For ff = 1 To haze
-                    tet = tet + LTrim(Str(fultime(ff))) + "/"
+            If InStr(LCase(line), LCase("SetTimeBan=")) <> 0 Then
+                banTimes = ""
+                ' Joins fultime(1) to fultime(BanTimeCount) with slashes, so 60 and 120 give
+                ' "60/120". Index 0 is not used.
+                For ff = 1 To BanTimeCount
+                    banTimes = banTimes + LTrim(Str(fultime(ff))) + "/"
 
                 Next
-                If Len(tet) > 0 Then
-                    tet = Mid(tet, 1, Len(tet) - 1)
+                If Len(banTimes) > 0 Then
+                    banTimes = Mid(banTimes, 1, Len(banTimes) - 1)
                 End If
-                ' With haze at zero nothing is collected, and the default list is written instead.
-                If tet = "" Then
-                    tet = "60/120/1440"
+                ' With BanTimeCount at zero nothing is collected, and the default list is written
+                ' instead.
+                If banTimes = "" Then
+                    banTimes = "60/120/1440"
                 End If
-                fereq = "SetTimeBan=" + tet
+                line = "SetTimeBan=" + banTimes
             End If
             If Me.CheckBox58.Checked = True Then
                 ' The whole map list is written in place of the MapItem1= line, one entry for each
                 ' row of MapControler from 1 to mapip. If the file has no MapItem1= line, no map
                 ' is written at all.
-                If InStr(LCase(fereq), LCase("MapItem1=")) <> 0 Then
+                If InStr(LCase(line), LCase("MapItem1=")) <> 0 Then
                     For kk = 1 To (mapip)
                         a = "MapItem" + LTrim(RTrim(Str(kk))) + "=" + MapControler(kk, 0) + "/" + MapControler(kk, 1) + " 1.0"
                         PrintLine(2, a)
@@ -86,39 +87,38 @@ Partial Public Class Form1
                 End If
                 ' Every existing MapItem line, the first one included, is skipped so old entries
                 ' don't stay next to the new list.
-                If InStr(LCase(fereq), LCase("MapItem")) <> 0 Then
-                    GoTo mamade
+                If InStr(LCase(line), LCase("MapItem")) <> 0 Then
+                    GoTo mimo
                 End If
             End If
 
             ' Kick reasons are always rewritten, numbered from 1 in ListBox3 order. An empty list
             ' removes all of them; a file without them gets them at its end, below.
-            If InStr(LCase(fereq), LCase("KickReason1=")) <> 0 Then
-                For xxxxx = 0 To Me.ListBox3.Items.Count - 1
-                    xxx = "KickReason" + LTrim(Str(xxxxx + 1)) + "=" + Me.ListBox3.Items(xxxxx)
-                    PrintLine(2, xxx)
+            If InStr(LCase(line), LCase("KickReason1=")) <> 0 Then
+                For reason = 0 To Me.ListBox3.Items.Count - 1
+                    reasonLine = "KickReason" + LTrim(Str(reason + 1)) + "=" + Me.ListBox3.Items(reason)
+                    PrintLine(2, reasonLine)
                 Next
             End If
-            ' Old KickReason lines are skipped. Both labels lead past the PrintLine.
-            If InStr(LCase(fereq), LCase("KickReason")) <> 0 Then
+            ' Old KickReason lines are skipped. The label leads past the PrintLine.
+            If InStr(LCase(line), LCase("KickReason")) <> 0 Then
                 GoTo mimo
             End If
 
-            PrintLine(2, fereq)
+            PrintLine(2, line)
 mimo:
-mamade:
         Loop
-        ' xxxxx is still unset when the file had no KickReason1= line to write the reasons at.
-        If IsNothing(xxxxx) Then
-            For xxxxx = 0 To Me.ListBox3.Items.Count - 1
-                PrintLine(2, "KickReason" + LTrim(Str(xxxxx + 1)) + "=" + Me.ListBox3.Items(xxxxx))
+        ' reason is still unset when the file had no KickReason1= line to write the reasons at.
+        If IsNothing(reason) Then
+            For reason = 0 To Me.ListBox3.Items.Count - 1
+                PrintLine(2, "KickReason" + LTrim(Str(reason + 1)) + "=" + Me.ListBox3.Items(reason))
             Next
         End If
         ' Both files have to be closed before Kill and Rename, which fail on an open file.
         FileClose(1)
         FileClose(2)
-        Kill(kilfile)
-        Rename(kilfile2, kilfile)
+        Kill(iniFile)
+        Rename(newIniFile, iniFile)
 
 
     End Sub
@@ -197,8 +197,8 @@ mamade:
                     Me.CheckBox34.Checked = False
                 Else
                     ' Both counters are reset so the slideshow starts from the first image.
-                    Greek = 0
-                    Pitter = 0
+                    ListCaughtUp = 0
+                    PictureIndex = 0
                     Form2.Enabled = True
                     Timer1.Enabled = True
                     Form2.Visible = True
@@ -206,7 +206,7 @@ mamade:
                 End If
             End If
         Else
-            Greek = 0
+            ListCaughtUp = 0
             Me.ListBox1.Items.Clear()
             Timer1.Enabled = False
             Form2.Visible = False
@@ -229,16 +229,16 @@ mamade:
 
             If Me.ListBox1.Items.Count < 1 Then Exit Sub
 
-            ' Pitter wraps around: with five files, 5 becomes 0 and -1 becomes 4.
-            If Pitter > Me.ListBox1.Items.Count - 1 Then Pitter = 0
-            If Pitter < 0 Then Pitter = Me.ListBox1.Items.Count - 1
+            ' PictureIndex wraps around: with five files, 5 becomes 0 and -1 becomes 4.
+            If PictureIndex > Me.ListBox1.Items.Count - 1 Then PictureIndex = 0
+            If PictureIndex < 0 Then PictureIndex = Me.ListBox1.Items.Count - 1
 
             ' The list entry is joined to the folder path with a backslash.
-            ListImage = Me.TextBox6.Text + "\" + Me.ListBox1.Items(Pitter)
+            ListImage = Me.TextBox6.Text + "\" + Me.ListBox1.Items(PictureIndex)
 
             Me.TextBox13.Text = ListImage
 
-            Me.ListBox1.SelectedIndex = Pitter
+            Me.ListBox1.SelectedIndex = PictureIndex
 
 
             Form2.picLoad()
@@ -250,7 +250,7 @@ mamade:
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        ' The tick only refreshes the file list and does not change Pitter.
+        ' The tick only refreshes the file list and does not change PictureIndex.
         Call listFileStart()   'обновляем список файлов в папке
 
     End Sub

@@ -36,7 +36,7 @@ Partial Public Class Form1
 
     Dim mapip 'счетчик массива заливки в сервер
     Public Shared SetTimeBan
-    Dim serv2
+    Dim gameType
     Dim artrettime
     Dim ServerRules
     Dim InitialMoney
@@ -49,7 +49,7 @@ Partial Public Class Form1
     Dim StrongSync
     Dim sound, battleye, internetserv, hname, timemap, etimef, maxplayers, warmup, fraglimit, timelimit
     Dim vote, psw, spectrmds, dmgblock, frcrspwn, actret, anum, Started, KeyPaste
-    Dim bell, gbell, cpuval, Gcpuval
+    Dim cpuUpdating, gcpuUpdating, cpuval, Gcpuval
     Dim cpuflag1, cpuflag2, cpuflag3, cpuflag4, cpuflag5, cpuflag6, cpuflag7, cpuflag8
     Dim gcpuflag1, gcpuflag2, gcpuflag3, gcpuflag4, gcpuflag5, gcpuflag6, gcpuflag7, gcpuflag8
 
@@ -58,7 +58,7 @@ Partial Public Class Form1
         If a = "" Then Exit Sub
         'вызов кста
         If InStr(a, "/tdm/") Then
-            aHcAgdm()
+            RekeyRespawn()
             CheckBox11.Enabled = True
             RezimNabludatelay(-1)
             CheckBox20.Enabled = True
@@ -74,11 +74,11 @@ Partial Public Class Form1
             TrackBar6.Minimum = 0
             NumericUpDown3.Enabled = True
             GroupBox16.Enabled = True
-            serv2 = "tdm"
+            gameType = "tdm"
         End If
         If InStr(a, "/dm/") Then
-            aHcAgdm()
-            serv2 = "dm"
+            RekeyRespawn()
+            gameType = "dm"
 
             CheckBox20.Enabled = False
             CheckBox21.Enabled = False
@@ -99,7 +99,7 @@ Partial Public Class Form1
             NumericUpDown3.Enabled = True
         End If
         If InStr(a, "/cta/") Then
-            aHcAgdm()
+            RekeyRespawn()
             CheckBox20.Enabled = True
             CheckBox21.Enabled = True
             CheckBox22.Enabled = True
@@ -116,10 +116,10 @@ Partial Public Class Form1
             arttimer()
             TrackBar6.Minimum = -1
             NumericUpDown3.Enabled = False
-            serv2 = "cta"
+            gameType = "cta"
         End If
         If InStr(a, "/ah/") Then
-            aHcAgdm()
+            RekeyRespawn()
             CheckBox20.Enabled = True
             CheckBox21.Enabled = True
             CheckBox22.Enabled = True
@@ -134,7 +134,7 @@ Partial Public Class Form1
             arttimer()
             TrackBar6.Minimum = -1
             NumericUpDown3.Enabled = False
-            serv2 = "ah"
+            gameType = "ah"
         End If
     End Sub
 
@@ -142,7 +142,7 @@ Partial Public Class Form1
     ''' Re-keys the respawn setting for the checked mode, by UpdateRespawn's rule: frcrspwn= for tdm
     ''' and dm (where -1 counts as 0), reinf= for cta and ah. An empty setting stays out of the line.
     ''' </summary>
-    Sub aHcAgdm()
+    Sub RekeyRespawn()
         If frcrspwn = "" Then Exit Sub
         If RadioButton1.Checked Or RadioButton2.Checked Then frcrspwn = "frcrspwn=" + LTrim(Str(IIf(TrackBar6.Value < 0, 0, TrackBar6.Value)))
         If RadioButton3.Checked Or RadioButton4.Checked Then frcrspwn = "reinf=" + LTrim(Str(TrackBar6.Value))
@@ -162,12 +162,12 @@ Partial Public Class Form1
 
             ' This drops the last four characters and appends ".ini", so "C:\srv\match.cfg"
             ' becomes "C:\srv\match.ini".
-            Dim loadplhf = Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini"
-            If My.Computer.FileSystem.FileExists(loadplhf) = False Then
+            Dim iniFile = Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini"
+            If My.Computer.FileSystem.FileExists(iniFile) = False Then
                 Exit Sub
             Else
 
-                FileOpen(1, loadplhf, OpenMode.Input)
+                FileOpen(1, iniFile, OpenMode.Input)
                 ' The file is closed however the read ends, so the next load can open it again.
                 Try
                 Dim sline
@@ -289,7 +289,7 @@ Partial Public Class Form1
                         DenyObject = "/" + DenyObject + "/"
 
 
-                        GenyObjectLoad()
+                        DenyObjectLoad()
                     End If
                     If InStr(sline, "settimeban=") Then
                         SetTimeBan = Mid(sline, InStr(sline, "settimeban=") + 11, Len(sline))
@@ -328,9 +328,9 @@ Partial Public Class Form1
 
 
                         ' Everything after the first "=" is kept with its original case.
-                        Dim lchname = Mid(line, InStr(line, "=") + 1, Len(line))
+                        Dim reason = Mid(line, InStr(line, "=") + 1, Len(line))
 
-                        ListBox3.Items.Add(lchname)
+                        ListBox3.Items.Add(reason)
 
 
                     End If
@@ -343,7 +343,7 @@ Partial Public Class Form1
             End If
         End If
     End Sub
-    Public Sub GenyObjectLoad()
+    Public Sub DenyObjectLoad()
         ' This expects CheckedListBox1 to hold at least 73 items, indexes 0 to 72. Every index is
         ' set, so items missing from the list are unchecked.
         For i = 0 To 72

@@ -159,24 +159,24 @@ check:  one = mapip
         Dim i
         Dim b = SetTimeBan
         Dim min, hour, day, month, year
-        Dim zas = ""
-        haze = 0
+        Dim digits = ""
+        BanTimeCount = 0
         ComboBox4.Items.Clear()
         ' Parsing starts at the second character and closes an entry at each "/", so text after
         ' the last "/" is dropped. E.g. "x10/1500/" gives fultime(1)=10 and fultime(2)=1500.
         For pos As Integer = 2 To Len(b)
             If GetChar(b, pos) = "/" Then
-                haze = haze + 1
+                BanTimeCount = BanTimeCount + 1
                 ' fultime is 1-based and must already be large enough for every entry. Entry i
                 ' belongs to ComboBox4 index i-1.
-                fultime(haze) = Val(zas)
-                zas = ""
+                fultime(BanTimeCount) = Val(digits)
+                digits = ""
             Else
-                zas = zas + GetChar(b, pos)
+                digits = digits + GetChar(b, pos)
             End If
         Next
-        zas = 0
-        For i = 1 To haze
+        digits = 0
+        For i = 1 To BanTimeCount
             ' Minutes are split using 30-day months and 12-month years. E.g. 1500 gives 0 years, 0
             ' months, 1 day, 1 hour, 0 minutes. Years wrap at 199.
             min = Int(fultime(i) Mod 60)
@@ -189,9 +189,9 @@ check:  one = mapip
     End Sub
     Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
         ComboBox4.Items.Add(LTrim(Str(NumericUpDown13.Value)) + "лет. " + LTrim(Str(NumericUpDown16.Value)) + "мес. " + LTrim(Str(NumericUpDown14.Value)) + "дн. " + LTrim(Str(NumericUpDown15.Value)) + "час. " + LTrim(Str(NumericUpDown18.Value)) + "мин.")
-        haze = haze + 1
+        BanTimeCount = BanTimeCount + 1
         ' Keeps fultime one index ahead of ComboBox4, matching SetTimeBanLoad.
-        fultime(haze) = GetDate(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
+        fultime(BanTimeCount) = ToMinutes(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
     End Sub
     Private Sub NumericUpDown18_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown18.ValueChanged
         ' Carrying into the hours box raises its ValueChanged, which can carry on into days.
@@ -205,7 +205,7 @@ check:  one = mapip
         ComboBox4.Items.RemoveAt(dex)
         ComboBox4.Items.Insert(dex, v)
         ' The +1 follows from fultime being 1-based.
-        fultime(dex + 1) = GetDate(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
+        fultime(dex + 1) = ToMinutes(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
         ComboBox4.SelectedIndex = dex
     End Sub
 
@@ -218,7 +218,7 @@ check:  one = mapip
         Dim v = LTrim(Str(NumericUpDown13.Value)) + "лет. " + LTrim(Str(NumericUpDown16.Value)) + "мес. " + LTrim(Str(NumericUpDown14.Value)) + "дн. " + LTrim(Str(NumericUpDown15.Value)) + "час. " + LTrim(Str(NumericUpDown18.Value)) + "мин."
         ComboBox4.Items.RemoveAt(dex)
         ComboBox4.Items.Insert(dex, v)
-        fultime(dex + 1) = GetDate(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
+        fultime(dex + 1) = ToMinutes(NumericUpDown13.Value, NumericUpDown16.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown18.Value)
         ComboBox4.SelectedIndex = dex
     End Sub
 End Class

@@ -54,7 +54,7 @@ Partial Public Class Form1
         status = False
         VkFiles()
         Konsol()
-        Pitter = 1
+        PictureIndex = 1
         CheckBox33.Checked = True
         ' These indeterminate items 25, 26 and 43 must match DenyObject below.
         CheckedListBox1.SetItemCheckState(25, CheckState.Indeterminate)
@@ -66,7 +66,7 @@ Partial Public Class Form1
         localhost = "localhost"
         ' This must match the items set to Indeterminate in CheckedListBox1 above.
         DenyObject = "/25/26/43"
-        serv2 = "tdm"
+        gameType = "tdm"
         timemap = "estime=9:00"
         sound = "-nosound"
         internetserv = "public=1"
@@ -170,7 +170,7 @@ Partial Public Class Form1
         TextBox1.Text = "dedicated\xrEngine.exe -i " + sound + " -silent_error_mode -fsltx ..\fsgame.ltx -ltx ..\user.ltx"
         TextBox1.Text = TextBox1.Text + " -$sv_status"
         TextBox1.Text = TextBox1.Text + " -start server("
-        TextBox1.Text = TextBox1.Text + map + "/" + serv2 + "/" + "ver=" + MapInfo(map, "ver") + "/"
+        TextBox1.Text = TextBox1.Text + map + "/" + gameType + "/" + "ver=" + MapInfo(map, "ver") + "/"
 
 
         ' battleye already ends with "/", so no separator is added before timemap.

@@ -131,13 +131,13 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
-        Dim bad
-        bad = LTrim(RTrim(TextBox3.Text))
+        Dim pass
+        pass = LTrim(RTrim(TextBox3.Text))
         ' One forbidden character (/ \ [ ] { }) discards the whole password. psw then becomes "",
         ' just as for empty input, and no "psw=" key is produced.
-        If InStr(bad, "/") <> 0 Or InStr(bad, "\") <> 0 Or InStr(bad, "[") <> 0 Or InStr(bad, "]") <> 0 Or InStr(bad, "{") <> 0 Or InStr(bad, "}") <> 0 Then bad = ""
-        If bad <> "" Then
-            psw = "psw=" + bad
+        If InStr(pass, "/") <> 0 Or InStr(pass, "\") <> 0 Or InStr(pass, "[") <> 0 Or InStr(pass, "]") <> 0 Or InStr(pass, "{") <> 0 Or InStr(pass, "}") <> 0 Then pass = ""
+        If pass <> "" Then
+            psw = "psw=" + pass
         Else
             psw = ""
         End If

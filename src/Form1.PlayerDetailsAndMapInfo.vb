@@ -125,10 +125,10 @@ Partial Public Class Form1
     ''' a is the map name and b is "name" or "ver". Any other b gives "False".
     ''' </summary>
     Public Function MapInfo(ByVal a, ByVal b)
-        ' Errors are skipped, so a failed read leaves dir$ empty and the result becomes "False".
+        ' Errors are skipped, so a failed read leaves info$ empty and the result becomes "False".
         On Error Resume Next
 
-        Dim Glevel_FILE, desc, Mymp, leveldesc, dir, Glevel_GROUP, gun, levelver As String
+        Dim Glevel_FILE, desc, Mymp, leveldesc, info, Glevel_GROUP, gun, levelver As String
 
         ' The level file is matched by name with any extension, and the first match is used.
         If My.Computer.FileSystem.GetFiles(TextBox9.Text, FileIO.SearchOption.SearchTopLevelOnly, a + ".*").Count > 0 Then
@@ -142,36 +142,36 @@ Partial Public Class Form1
                     ' itself is returned.
                     desc$ = LCase(InputString(12, 255))
                     Mymp$ = Mid(desc$, InStr(desc$, "level_name = ") + 13, Len(desc$))
-                    dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
-                    If dir$ = "" Or InStr(desc$, "level_name = ") = 0 Then dir$ = a
+                    info$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
+                    If info$ = "" Or InStr(desc$, "level_name = ") = 0 Then info$ = a
                 Case "ver"
                     desc$ = LCase(InputString(12, 255))
                     Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
-                    dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
-                    If dir$ = "" Or InStr(desc$, "level_ver = ") = 0 Then dir$ = "1.0"
+                    info$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
+                    If info$ = "" Or InStr(desc$, "level_ver = ") = 0 Then info$ = "1.0"
             End Select
             FileClose(12)
         Else
             ' Without a level file, "name" returns the map name and "ver" "1.0".
-            If b = "name" Then dir$ = a Else dir$ = "1.0"
-            Return dir$
+            If b = "name" Then info$ = a Else info$ = "1.0"
+            Return info$
             If My.Computer.FileSystem.FindInFiles(TextBox9.Text, a, False, FileIO.SearchOption.SearchTopLevelOnly).Count > 0 Then
                 Glevel_FILE = My.Computer.FileSystem.FindInFiles(TextBox9.Text, a, False, FileIO.SearchOption.SearchTopLevelOnly)(0)
                 FileOpen(12, Glevel_FILE, OpenMode.Input)
                 Select Case b
                     Case "name"
-                        dir$ = a
+                        info$ = a
                     Case "ver"
                         desc$ = LCase(InputString(12, 255))
                         Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
-                        dir$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
-                        If dir$ = "" Then dir$ = "1.0"
+                        info$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
+                        If info$ = "" Then info$ = "1.0"
                 End Select
                 FileClose(12)
             End If
         End If
-        If dir$ = "" Then dir$ = "False"
-        Return dir$
+        If info$ = "" Then info$ = "False"
+        Return info$
     End Function
 
 End Class

@@ -118,8 +118,8 @@ Partial Public Class Form1
         Else
             cpuflag1 = 0
         End If
-        ' While bell is 1 the flag is still updated but the affinity is not applied.
-        If bell = 1 Then Exit Sub
+        ' While cpuUpdating is 1 the flag is still updated but the affinity is not applied.
+        If cpuUpdating = 1 Then Exit Sub
         cpuStart()
     End Sub
 
@@ -129,7 +129,7 @@ Partial Public Class Form1
         Else
             cpuflag2 = 0
         End If
-        If bell = 1 Then Exit Sub
+        If cpuUpdating = 1 Then Exit Sub
         cpuStart()
 
     End Sub
@@ -139,7 +139,7 @@ Partial Public Class Form1
         Else
             cpuflag3 = 0
         End If
-        If bell = 1 Then Exit Sub
+        If cpuUpdating = 1 Then Exit Sub
         cpuStart()
 
     End Sub
@@ -149,7 +149,7 @@ Partial Public Class Form1
         Else
             cpuflag4 = 0
         End If
-        If bell = 1 Then Exit Sub
+        If cpuUpdating = 1 Then Exit Sub
         cpuStart()
 
     End Sub
@@ -159,7 +159,7 @@ Partial Public Class Form1
         Else
             cpuflag5 = 0
         End If
-        If bell = 1 Then Exit Sub
+        If cpuUpdating = 1 Then Exit Sub
         cpuStart()
 
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class Form1
         Else
             cpuflag6 = 0
         End If
-        If bell = 1 Then Exit Sub
+        If cpuUpdating = 1 Then Exit Sub
         cpuStart()
 
     End Sub
@@ -179,7 +179,7 @@ Partial Public Class Form1
         Else
             cpuflag7 = 0
         End If
-        If bell = 1 Then Exit Sub
+        If cpuUpdating = 1 Then Exit Sub
         cpuStart()
 
     End Sub
@@ -189,16 +189,16 @@ Partial Public Class Form1
         Else
             cpuflag8 = 0
         End If
-        If bell = 1 Then Exit Sub
+        If cpuUpdating = 1 Then Exit Sub
         cpuStart()
 
     End Sub
 
     Sub cpu()
         Dim a As Object = System.Environment.ProcessorCount
-        ' bell stays 1 while the boxes change in code, so their handlers update the flags without
-        ' calling cpuStart.
-        bell = 1
+        ' cpuUpdating stays 1 while the boxes change in code, so their handlers update the flags
+        ' without calling cpuStart.
+        cpuUpdating = 1
         ' In a single-line If, the statements after the colon belong to the Else. A box past the
         ' core count is therefore both hidden and cleared. Bits above 128 are never offered.
         If a >= 1 Then CheckBox38.Visible = True Else CheckBox38.Visible = False : CheckBox38.Checked = False
@@ -210,14 +210,14 @@ Partial Public Class Form1
         If a >= 7 Then CheckBox44.Visible = True Else CheckBox44.Visible = False : CheckBox44.Checked = False
         If a >= 8 Then CheckBox45.Visible = True Else CheckBox45.Visible = False : CheckBox45.Checked = False
 
-        bell = 0
+        cpuUpdating = 0
     End Sub
 
     Sub cpuUp(ByVal a As Object)
         If ProcessUser = 0 Then Exit Sub
         ' Only a value equal to True refreshes the boxes; anything else leaves them untouched.
         If a = True Then
-            bell = 1
+            cpuUpdating = 1
             ' Decoding runs from the highest bit down, subtracting each weight: a mask of 13
             ' checks 41 (8), 40 (4) and 38 (1).
             Dim ua As IntPtr = Process.GetProcessById(ProcessUser).ProcessorAffinity
@@ -271,7 +271,7 @@ Partial Public Class Form1
             End If
             ' The whole mask is kept, as Timer2 compares it with the live affinity.
             cpuval = ua.ToInt32
-            bell = 0
+            cpuUpdating = 0
         End If
     End Sub
 
@@ -297,7 +297,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub gcpu()
         Dim a As Object = System.Environment.ProcessorCount
-        gbell = 1
+        gcpuUpdating = 1
         If a >= 1 Then CheckBox51.Visible = True Else CheckBox51.Visible = False : CheckBox51.Checked = False
         If a >= 2 Then CheckBox53.Visible = True Else CheckBox53.Visible = False : CheckBox53.Checked = False
         If a >= 3 Then CheckBox55.Visible = True Else CheckBox55.Visible = False : CheckBox55.Checked = False
@@ -307,13 +307,13 @@ Partial Public Class Form1
         If a >= 7 Then CheckBox52.Visible = True Else CheckBox52.Visible = False : CheckBox52.Checked = False
         If a >= 8 Then CheckBox50.Visible = True Else CheckBox50.Visible = False : CheckBox50.Checked = False
 
-        gbell = 0
+        gcpuUpdating = 0
     End Sub
 
     Sub gcpuUp(ByVal a As Object)
         If ProcessGame = 0 Then Exit Sub
         If a = True Then
-            gbell = 1
+            gcpuUpdating = 1
             Dim ua As IntPtr = Process.GetProcessById(ProcessGame).ProcessorAffinity
             Dim c As Object = ua.ToInt32
             If c >= 128 Then
@@ -364,7 +364,7 @@ Partial Public Class Form1
                 CheckBox51.Checked = False
             End If
             Gcpuval = ua.ToInt32
-            gbell = 0
+            gcpuUpdating = 0
         End If
     End Sub
     Sub gcpuStart()
@@ -387,7 +387,7 @@ Partial Public Class Form1
         Else
             gcpuflag1 = 0
         End If
-        If gbell = 1 Then Exit Sub
+        If gcpuUpdating = 1 Then Exit Sub
         gcpuStart()
     End Sub
     Private Sub CheckBox53_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox53.CheckedChanged
@@ -396,7 +396,7 @@ Partial Public Class Form1
         Else
             gcpuflag2 = 0
         End If
-        If gbell = 1 Then Exit Sub
+        If gcpuUpdating = 1 Then Exit Sub
         gcpuStart()
     End Sub
     Private Sub CheckBox55_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox55.CheckedChanged
@@ -405,7 +405,7 @@ Partial Public Class Form1
         Else
             gcpuflag3 = 0
         End If
-        If gbell = 1 Then Exit Sub
+        If gcpuUpdating = 1 Then Exit Sub
         gcpuStart()
     End Sub
     Private Sub CheckBox57_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox57.CheckedChanged
@@ -414,7 +414,7 @@ Partial Public Class Form1
         Else
             gcpuflag4 = 0
         End If
-        If gbell = 1 Then Exit Sub
+        If gcpuUpdating = 1 Then Exit Sub
         gcpuStart()
     End Sub
     Private Sub CheckBox56_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox56.CheckedChanged
@@ -423,7 +423,7 @@ Partial Public Class Form1
         Else
             gcpuflag5 = 0
         End If
-        If gbell = 1 Then Exit Sub
+        If gcpuUpdating = 1 Then Exit Sub
         gcpuStart()
     End Sub
     Private Sub CheckBox54_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox54.CheckedChanged
@@ -432,7 +432,7 @@ Partial Public Class Form1
         Else
             gcpuflag6 = 0
         End If
-        If gbell = 1 Then Exit Sub
+        If gcpuUpdating = 1 Then Exit Sub
         gcpuStart()
     End Sub
     Private Sub CheckBox52_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox52.CheckedChanged
@@ -441,7 +441,7 @@ Partial Public Class Form1
         Else
             gcpuflag7 = 0
         End If
-        If gbell = 1 Then Exit Sub
+        If gcpuUpdating = 1 Then Exit Sub
         gcpuStart()
     End Sub
     Private Sub CheckBox50_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox50.CheckedChanged
@@ -450,7 +450,7 @@ Partial Public Class Form1
         Else
             gcpuflag8 = 0
         End If
-        If gbell = 1 Then Exit Sub
+        If gcpuUpdating = 1 Then Exit Sub
         gcpuStart()
     End Sub
 

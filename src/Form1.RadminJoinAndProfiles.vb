@@ -141,16 +141,16 @@ Partial Public Class Form1
 
     Private Sub Button25_Click(sender As System.Object, e As System.EventArgs) Handles Button25.Click
         If TextBox22.Text = "" Then Exit Sub
-        Dim load222, obrp, obpr, sr, radminfile, maprotfile, bat_old
+        Dim answer, iniName, iniPath, sr, radminfile, maprotfile, bat_old
         TextBox20.ReadOnly = True
-        obrp = ""
-        obpr = ""
+        iniName = ""
+        iniPath = ""
         If My.Computer.FileSystem.FileExists(TextBox7.Text) Then
             SaveIniKontroler()
             ' Replaces the last four characters with ".ini", so "server.cfg" becomes "server.ini".
-            ' obrp keeps only the file name.
-            obpr = Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini"
-            obrp = My.Computer.FileSystem.GetName(Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini")
+            ' iniName keeps only the file name.
+            iniPath = Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini"
+            iniName = My.Computer.FileSystem.GetName(Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini")
         End If
         SaveBat()
         sr = TextBox22.Text & "\all_server_settings.ltx"
@@ -171,12 +171,12 @@ modR1:
         If My.Computer.FileSystem.DirectoryExists(TextBox22.Text & "\AdminProfile\" & TextBox20.Text) = False Then
             GoTo modR2
         Else
-            load222 = MsgBox("Такой профиль уже существует. Заменить?", vbYesNo)
-            If load222 = vbYes Then
+            answer = MsgBox("Такой профиль уже существует. Заменить?", vbYesNo)
+            If answer = vbYes Then
                 My.Computer.FileSystem.DeleteDirectory(TextBox22.Text & "\AdminProfile\" + (TextBox20.Text), FileIO.DeleteDirectoryOption.DeleteAllContents)
                 GoTo modR1
             End If
-            If load222 = vbNo Then
+            If answer = vbNo Then
                 TextBox20.ReadOnly = False
                 Exit Sub
             End If
@@ -186,9 +186,9 @@ modR2:
         My.Computer.FileSystem.CreateDirectory(TextBox22.Text & "\AdminProfile\" + (TextBox20.Text))
         ' Every file is copied with a ".profile" suffix, and any source file that does not exist
         ' is skipped.
-        If obpr <> "" Then
-            If My.Computer.FileSystem.FileExists(obpr) And obrp <> "" Then
-                My.Computer.FileSystem.CopyFile(obpr, TextBox22.Text & "\AdminProfile\" & TextBox20.Text & "\" & obrp + ".profile")
+        If iniPath <> "" Then
+            If My.Computer.FileSystem.FileExists(iniPath) And iniName <> "" Then
+                My.Computer.FileSystem.CopyFile(iniPath, TextBox22.Text & "\AdminProfile\" & TextBox20.Text & "\" & iniName + ".profile")
             End If
         End If
         If My.Computer.FileSystem.FileExists(sr) Then
@@ -209,15 +209,15 @@ modR3:
     End Sub
 
     Sub ProfileLoad()
-        Dim load222, filepath, cbds
+        Dim folderName, filepath, i
         If My.Computer.FileSystem.DirectoryExists(TextBox22.Text & "\AdminProfile") = True Then
             filepath = TextBox22.Text & "\AdminProfile"
             ComboBox3.Items.Clear()
-            For cbds = 0 To My.Computer.FileSystem.GetDirectories(filepath).Count - 1
+            For i = 0 To My.Computer.FileSystem.GetDirectories(filepath).Count - 1
                 ' Strips the parent path and backslash to leave the folder name. For example,
                 ' "C:\g\AdminProfile\duel" gives "duel".
-                load222 = Mid(My.Computer.FileSystem.GetDirectories(filepath).Item(cbds), Len(filepath & "\") + 1, Len(My.Computer.FileSystem.GetDirectories(filepath).Item(cbds)))
-                ComboBox3.Items.Add(load222)
+                folderName = Mid(My.Computer.FileSystem.GetDirectories(filepath).Item(i), Len(filepath & "\") + 1, Len(My.Computer.FileSystem.GetDirectories(filepath).Item(i)))
+                ComboBox3.Items.Add(folderName)
             Next
         Else
             ComboBox3.Items.Clear()

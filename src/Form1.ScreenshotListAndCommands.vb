@@ -7,8 +7,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Dim ProcessUser, CommandServ, KeyEnter As Object
-    Public Shared ListImage, Pitter As Object
-    Dim Greek, ffire As Object
+    Public Shared ListImage, PictureIndex As Object
+    Dim ListCaughtUp, ffire As Object
 
     Friend WithEvents TrackBar7 As System.Windows.Forms.TrackBar
 
@@ -22,10 +22,10 @@ Partial Public Class Form1
         End If
         ' Only top-level .jpg files are counted and matched by name.
         rs = My.Computer.FileSystem.GetFiles(TextBox6.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Count
-        ' Greek becomes 1 only once the list matches the folder. Files found before that are just
-        ' listed, and only later arrivals are shown in the viewer.
+        ' ListCaughtUp becomes 1 only once the list matches the folder. Files found before that are
+        ' just listed, and only later arrivals are shown in the viewer.
         If rs = ListBox1.Items.Count Then
-            Greek = 1
+            ListCaughtUp = 1
             Exit Sub
         End If
         For i = 0 To rs - 1
@@ -41,16 +41,16 @@ Partial Public Class Form1
                 AllNames = My.Computer.FileSystem.GetFiles(TextBox6.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")(i)
                 entry = My.Computer.FileSystem.GetName(AllNames)
                 ListBox1.Items.Add(entry)
-                If Greek = 1 Then
+                If ListCaughtUp = 1 Then
                     If CheckBox31.Checked Then
                         ' With CheckBox31 checked the newest file is selected. Otherwise the
                         ' viewer reloads the previously selected entry.
-                        Pitter = ListBox1.Items.Count - 1
+                        PictureIndex = ListBox1.Items.Count - 1
                     End If
-                    ListImage = TextBox6.Text + "\" + ListBox1.Items(Pitter)
+                    ListImage = TextBox6.Text + "\" + ListBox1.Items(PictureIndex)
                     ' Setting SelectedIndex can raise SelectedIndexChanged, which also loads the
                     ' picture when CheckBox34 is checked.
-                    ListBox1.SelectedIndex = Pitter
+                    ListBox1.SelectedIndex = PictureIndex
                     Form2.picLoad()
 
                 End If
@@ -60,8 +60,8 @@ Partial Public Class Form1
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
         If Not CheckBox34.Checked Then Exit Sub
-        Pitter = ListBox1.SelectedIndex
-        ListImage = TextBox6.Text + "\" + ListBox1.Items(Pitter)
+        PictureIndex = ListBox1.SelectedIndex
+        ListImage = TextBox6.Text + "\" + ListBox1.Items(PictureIndex)
         Form2.picLoad()
     End Sub
 

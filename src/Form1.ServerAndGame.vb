@@ -116,7 +116,7 @@ Partial Public Class Form1
 
                 On Error Resume Next
 
-                Dim foo = (Process.GetProcessById(ProcessGame).PeakWorkingSet64)
+                Dim probe = Process.GetProcessById(ProcessGame).PeakWorkingSet64
 
                 If Err.Number <> 0 Then
 
