@@ -1,7 +1,7 @@
 ''' <summary>Page 2: remote-admin commands and the console table, through the clipboard.</summary>
 Public Class ConsoleTests
     <Fact>
-    Sub J13_RemoteAdminCommandsGoToTheClipboard()
+    Sub RemoteAdminCommandsGoToTheClipboard()
         Dim game = UseGame()
         Dim commands = {"Button5", "ra config_dump_all", "Button12", "ra screenshot_all", "Button13", "sv_votestop", "Button14", "g_restart",
                         "Button15", "g_restart_fast", "Button16", "sv_listplayers", "Button17", "sv_listmaps", "Button18", "sv_prevmap",
@@ -28,7 +28,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Sub J14_ConsoleTable()
+    Sub ConsoleTable()
         Dim game = UseGame()
         File.WriteAllText(game & "/userdata/all_server_settings.ltx", "sv_max_ping_limit 500" & vbLf)
         File.AppendAllText(game & "/userdata/user.ltx", "g_always_run off" & vbLf)
@@ -69,7 +69,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Sub J15_ColourCode()
+    Sub ColourCode()
         UseGame()
         Ui(Sub() F1.ColorDialog1.Color = Drawing.Color.FromArgb(255, 0, 0))
         ClickAnswering(Function() F1.Button22, "key Return")

@@ -5,7 +5,7 @@ Public Class ControllerTests
     End Function
 
     <Fact>
-    Sub J16_ControllerSettingsLoadChangeAndSave()
+    Sub ControllerSettingsLoadChangeAndSave()
         Dim game = UseGame()
         Ui(Sub()
                Assert.Equal("Play fair", F1.TextBox11.Text)

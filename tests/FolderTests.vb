@@ -1,6 +1,6 @@
 Public Class FolderTests
     <Fact>
-    Sub J2_ChooseGameFolder()
+    Sub ChooseGameFolder()
         ' A folder whose fsgame.ltx names no screenshots folder fails, and leaves fsgame.ltx closed.
         Dim bare = NewGame()
         File.WriteAllText(bare & "/bin/fsgame.ltx", "")
@@ -29,7 +29,7 @@ Public Class FolderTests
     End Sub
 
     <Fact>
-    Sub J3_ChooseControllerAndAntiCheat()
+    Sub ChooseControllerAndAntiCheat()
         Dim game = UseGame()
         Ui(Sub()
                F1.TextBox7.Text = "" : F1.TextBox8.Text = "" : F1.NumericUpDown5.Value = 0 : F1.ListBox3.Items.Clear()

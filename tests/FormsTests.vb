@@ -1,7 +1,7 @@
 ''' <summary>The forms Form1 opens: map rotation (Form5), network panel (Form6) and Form3.</summary>
 Public Class FormsTests
     <Fact>
-    Sub J23_MapRotation()
+    Sub MapRotation()
         Dim game = UseGame()
         Dim file = game & "/userdata/maprot_list.ltx"
         IO.File.WriteAllLines(file, {"sv_addmap mp_firestation/ver=1.0", "sv_addmap mp_pool"})
@@ -27,7 +27,7 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Sub J24_NetworkPanel()
+    Sub NetworkPanel()
         Dim game = UseGame()
         Dim panel = Function() WindowsApplication6.My.MyProject.Forms.Form6
         Try
@@ -63,7 +63,7 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Sub J25_Form3OpensBesideForm1()
+    Sub Form3OpensBesideForm1()
         UseGame()
         Ui(Sub()
                Click(F1.Button24)
@@ -79,7 +79,7 @@ End Class
 ''' <summary>Folders and options kept in My.Settings across starts.</summary>
 Public Class SettingsTests
     <Fact>
-    Sub J26_AFolderChosenIsInItsBoxAtTheNextStart()
+    Sub AFolderChosenIsInItsBoxAtTheNextStart()
         Dim game = NewGame()
         Ui(Sub()
                F1.TextBox9.Text = ""

@@ -1,7 +1,7 @@
 ''' <summary>Launch options on page 0 and the launch line they build (issue: Form1's missing members).</summary>
 Public Class LaunchTests
     <Fact>
-    Sub J4_EachOptionChangesItsKey()
+    Sub EachOptionChangesItsKey()
         Dim game = UseGame()
         Ui(Sub()
                Dim line = Function() F1.TextBox1.Text
@@ -30,7 +30,7 @@ Public Class LaunchTests
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
-    Sub J4_LineSavedAndReadBackSetsTheSameControlsAndLine(cta As Boolean)
+    Sub LineSavedAndReadBackSetsTheSameControlsAndLine(cta As Boolean)
         UseGame()
         Dim saved = Ui(Function()
                            F1.TextBox2.Text = "Arena" : F1.TextBox3.Text = "pass" : F1.ComboBox1.SelectedItem = "mp_pool"

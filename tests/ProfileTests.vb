@@ -1,7 +1,7 @@
 ''' <summary>Remote admin login and settings profiles (page 3).</summary>
 Public Class ProfileTests
     <Fact>
-    Sub J17_RemoteAdminLoginIsWrittenAndReadBack()
+    Sub RemoteAdminLoginIsWrittenAndReadBack()
         Dim game = UseGame()
         Ui(Sub()
                F1.SaveBat()
@@ -18,7 +18,7 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
-    Sub J18_ProfilesSaveLoadAndDelete()
+    Sub ProfilesSaveLoadAndDelete()
         Dim game = UseGame()
         Dim user = game & "/userdata"
         Dim names = Function(dir As String) Directory.GetFiles(dir).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f, StringComparer.Ordinal).ToArray()

@@ -7,7 +7,7 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Sub J19_Viewer()
+    Sub Viewer()
         Dim game = UseGame()
         Dim shots = game & "/userdata/Screenshots"
         Jpeg(shots & "/a.jpg") : Jpeg(shots & "/b.jpg")
@@ -41,7 +41,7 @@ Public Class ScreenTests
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
-    Sub J20_ClearTheScreenshotsFolder(keep As Boolean)
+    Sub ClearTheScreenshotsFolder(keep As Boolean)
         Dim game = UseGame()
         Dim shots = game & "/userdata/Screenshots"
         For Each f In {"a.ltx", "a.jpg"}

@@ -26,7 +26,7 @@ Public Class ServerTests
     End Function
 
     <Fact>
-    Sub J6_StartServer()
+    Sub StartServer()
         Dim game = UseGame()
         Try
             Ui(Sub() Click(F1.Button1))
@@ -50,7 +50,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Sub J7_StartThroughTheController()
+    Sub StartThroughTheController()
         Dim game = UseGame()
         Try
             Ui(Sub() Click(F1.Button9))
@@ -74,7 +74,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Sub J8_StopServer()
+    Sub StopServer()
         Dim game = UseGame()
         Ui(Sub() Click(F1.Button1))
         Dim p = Server(game)
@@ -90,7 +90,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Sub J9_RestartAfterACrashTheWayItWasStarted()
+    Sub RestartAfterACrashTheWayItWasStarted()
         Dim game = UseGame()
         Try
             Ui(Sub() WindowsApplication6.My.MyProject.Forms.Form6.CheckBox2.Checked = True)
@@ -117,7 +117,7 @@ Public Class ServerTests
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
-    Sub J10_CleanUpWhileTheServerRuns(keepScreens As Boolean)
+    Sub CleanUpWhileTheServerRuns(keepScreens As Boolean)
         Dim game = UseGame()
         Dim logs = Directory.CreateDirectory(Path.Combine(game, "userdata", "logs")).FullName
         Dim shots = Path.Combine(game, "userdata", "Screenshots")
@@ -141,7 +141,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Sub J11_ServerCoresAndPriority()
+    Sub ServerCoresAndPriority()
         Dim game = UseGame()
         Try
             Ui(Sub() Click(F1.Button1))
@@ -160,7 +160,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Sub J12_TheGame()
+    Sub TheGame()
         Dim game = UseGame()
         Try
             Ui(Sub() Click(F1.Button2))
@@ -191,7 +191,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Sub J1_ServerAndGameRunningAtStartAreTracked()
+    Sub ServerAndGameRunningAtStartAreTracked()
         Dim game = UseGame()
         Try
             Process.Start(game & "/bin/dedicated/xrEngine.exe", "-i")

@@ -1,6 +1,6 @@
 Public Class StartTests
     <Fact>
-    Sub J1_StartsWithTitleAndFolderPageThenBuildsTheDefaultLine()
+    Sub StartsWithTitleAndFolderPageThenBuildsTheDefaultLine()
         App.Start()
         Assert.Equal("STALKER  ADMIN v1.25", App.FirstTitle)
         Assert.Equal(4, App.FirstPage)

@@ -14,7 +14,7 @@ Public Class StatsTests
     End Function
 
     <Fact>
-    Sub J21_Statistics()
+    Sub Statistics()
         Dim game = UseGame()
         Dump(game, 40)
         Ui(Sub()
@@ -57,7 +57,7 @@ Public Class StatsTests
     End Sub
 
     <Fact>
-    Sub J22_MatchLogs()
+    Sub MatchLogs()
         Dim game = UseGame()
         Dim games = Directory.CreateDirectory(Dump(game, 40) & "/games").FullName
         Dim player = {"[wpn_usage_player_0]"}.Concat(Enumerable.Range(1, 15).Select(Function(i) "stat_" & i & " = " & i)).Concat(
@@ -85,7 +85,7 @@ Public Class StatsTests
     End Sub
 
     <Fact>
-    Sub J22_MatchLogsWithNoGameOfTheDumpsDayCloseAndForm1Answers()
+    Sub MatchLogsWithNoGameOfTheDumpsDayCloseAndForm1Answers()
         Dim game = UseGame()
         Dim old = Directory.CreateDirectory(Dump(game, 40) & "/games").FullName & "/game1.ltx"
         File.WriteAllText(old, "[wpn_usage_player_0]")

@@ -1,7 +1,7 @@
 ''' <summary>World settings in all_server_settings.ltx (statusworld).</summary>
 Public Class WorldTests
     <Fact>
-    Sub J5_EachWorldSettingWritesItsLine()
+    Sub EachWorldSettingWritesItsLine()
         Dim game = UseGame()
         Ui(Sub()
                F1.CheckBox4.Checked = True : F1.CheckBox5.Checked = True : F1.CheckBox6.Checked = True
