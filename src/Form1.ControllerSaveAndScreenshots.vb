@@ -126,7 +126,7 @@ mimo:
         If My.Computer.FileSystem.DirectoryExists(Me.TextBox6.Text) Then
         Dim s
         Dim a
-        Dim zz As String
+        Dim foundFile As String
             s = MsgBox("Вы точно хотите удалить все из папки " & Me.TextBox6.Text, MsgBoxStyle.YesNo)
             'на ошибку не обращать внимания
             On Error Resume Next
@@ -139,30 +139,30 @@ mimo:
                 ' проверяем существует ли папка (directoryexist)
                 If My.Computer.FileSystem.DirectoryExists(a) Then
                     If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx").Count > 0 Then
-                        For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx")
-                            FileIO.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        For Each foundFile In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.ltx")
+                            FileIO.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                         Next
                     End If
                     If My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg").Count > 0 Then
                         'если отмечено то переносим в другую папку
                         If Me.CheckBox49.Checked = False Then
-                            For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg")
-                                FileIO.FileSystem.DeleteFile(zz, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                            For Each foundFile In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg")
+                                FileIO.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                                 'либо удаляем
                             Next
                         Else
-                            Dim jj
-                            Dim aaa = Me.TextBox22.Text & "\screenshotsAll"
-                            Dim c = Me.TextBox22.Text & "\screenshotsAll\" & Date.Today
+                            Dim target
+                            Dim allFolder = Me.TextBox22.Text & "\screenshotsAll"
+                            Dim dayFolder = Me.TextBox22.Text & "\screenshotsAll\" & Date.Today
                             'проверяем существует ли папка (directoryexist)
-                            If Not My.Computer.FileSystem.DirectoryExists(aaa) Then
-                                My.Computer.FileSystem.CreateDirectory(aaa)
-                                If Not My.Computer.FileSystem.DirectoryExists(c) Then
-                                    My.Computer.FileSystem.CreateDirectory(c)
+                            If Not My.Computer.FileSystem.DirectoryExists(allFolder) Then
+                                My.Computer.FileSystem.CreateDirectory(allFolder)
+                                If Not My.Computer.FileSystem.DirectoryExists(dayFolder) Then
+                                    My.Computer.FileSystem.CreateDirectory(dayFolder)
                                 End If
                             Else
-                                If Not My.Computer.FileSystem.DirectoryExists(c) Then
-                                    My.Computer.FileSystem.CreateDirectory(c)
+                                If Not My.Computer.FileSystem.DirectoryExists(dayFolder) Then
+                                    My.Computer.FileSystem.CreateDirectory(dayFolder)
                                 End If
 
                             End If
@@ -170,10 +170,10 @@ mimo:
                             ' Screenshots from subfolders all land in the one day folder. MoveFile
                             ' overwrites, so of two screenshots with the same name only the last
                             ' one moved is kept.
-                            For Each zz In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg")
-                                jj = c & "\" & My.Computer.FileSystem.GetName(zz)
-                                My.Computer.FileSystem.MoveFile(zz, jj, True)
-                            Next zz
+                            For Each foundFile In My.Computer.FileSystem.GetFiles(a, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg")
+                                target = dayFolder & "\" & My.Computer.FileSystem.GetName(foundFile)
+                                My.Computer.FileSystem.MoveFile(foundFile, target, True)
+                            Next foundFile
                         End If
                     End If
                 Else
@@ -192,8 +192,8 @@ mimo:
                 ' stops the timer and hides Form2.
                 Me.CheckBox34.Checked = False
             Else
-                Dim AA = My.Computer.FileSystem.GetFiles(Me.TextBox6.Text, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg").Count
-                If AA < 1 Then
+                Dim shots = My.Computer.FileSystem.GetFiles(Me.TextBox6.Text, FileIO.SearchOption.SearchAllSubDirectories, "*.jpg").Count
+                If shots < 1 Then
                     Me.CheckBox34.Checked = False
                 Else
                     ' Both counters are reset so the slideshow starts from the first image.

@@ -128,7 +128,7 @@ Partial Public Class Form1
         ' Errors are skipped, so a failed read leaves info$ empty and the result becomes "False".
         On Error Resume Next
 
-        Dim Glevel_FILE, desc, Mymp, leveldesc, info, Glevel_GROUP, gun, levelver As String
+        Dim Glevel_FILE, desc, rest, leveldesc, info, Glevel_GROUP, gun, levelver As String
 
         ' The level file is matched by name with any extension, and the first match is used.
         If My.Computer.FileSystem.GetFiles(TextBox9.Text, FileIO.SearchOption.SearchTopLevelOnly, a + ".*").Count > 0 Then
@@ -141,13 +141,13 @@ Partial Public Class Form1
                     ' carriage return ending its value must fall within them, or the map name
                     ' itself is returned.
                     desc$ = LCase(InputString(12, 255))
-                    Mymp$ = Mid(desc$, InStr(desc$, "level_name = ") + 13, Len(desc$))
-                    info$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
+                    rest$ = Mid(desc$, InStr(desc$, "level_name = ") + 13, Len(desc$))
+                    info$ = Mid(rest$, 1, InStr(rest$, vbCr) - 1)
                     If info$ = "" Or InStr(desc$, "level_name = ") = 0 Then info$ = a
                 Case "ver"
                     desc$ = LCase(InputString(12, 255))
-                    Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
-                    info$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
+                    rest$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
+                    info$ = Mid(rest$, 1, InStr(rest$, vbCr) - 1)
                     If info$ = "" Or InStr(desc$, "level_ver = ") = 0 Then info$ = "1.0"
             End Select
             FileClose(12)
@@ -163,8 +163,8 @@ Partial Public Class Form1
                         info$ = a
                     Case "ver"
                         desc$ = LCase(InputString(12, 255))
-                        Mymp$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
-                        info$ = Mid(Mymp$, 1, InStr(Mymp$, Chr(13)) - 1)
+                        rest$ = Mid(desc$, InStr(desc$, "level_ver = ") + 12, Len(desc$))
+                        info$ = Mid(rest$, 1, InStr(rest$, vbCr) - 1)
                         If info$ = "" Then info$ = "1.0"
                 End Select
                 FileClose(12)

@@ -141,7 +141,7 @@ Partial Public Class Form1
 
     Private Sub Button25_Click(sender As System.Object, e As System.EventArgs) Handles Button25.Click
         If TextBox22.Text = "" Then Exit Sub
-        Dim answer, iniName, iniPath, sr, radminfile, maprotfile, bat_old
+        Dim answer, iniName, iniPath, settingsfile, radminfile, maprotfile, bat_old
         TextBox20.ReadOnly = True
         iniName = ""
         iniPath = ""
@@ -153,7 +153,7 @@ Partial Public Class Form1
             iniName = My.Computer.FileSystem.GetName(Mid(TextBox7.Text, 1, Len(TextBox7.Text) - 4) & ".ini")
         End If
         SaveBat()
-        sr = TextBox22.Text & "\all_server_settings.ltx"
+        settingsfile = TextBox22.Text & "\all_server_settings.ltx"
         radminfile = TextBox22.Text & "\radmin.ltx"
         maprotfile = TextBox22.Text & "\maprot_list.ltx"
         bat_old = TextBox5.Text & "\Сервак.bat"
@@ -191,8 +191,8 @@ modR2:
                 My.Computer.FileSystem.CopyFile(iniPath, TextBox22.Text & "\AdminProfile\" & TextBox20.Text & "\" & iniName + ".profile")
             End If
         End If
-        If My.Computer.FileSystem.FileExists(sr) Then
-            My.Computer.FileSystem.CopyFile(sr, TextBox22.Text & "\AdminProfile\" & TextBox20.Text & "\" & "all_server_settings.ltx" & ".profile")
+        If My.Computer.FileSystem.FileExists(settingsfile) Then
+            My.Computer.FileSystem.CopyFile(settingsfile, TextBox22.Text & "\AdminProfile\" & TextBox20.Text & "\" & "all_server_settings.ltx" & ".profile")
         End If
         If My.Computer.FileSystem.FileExists(radminfile) Then
             My.Computer.FileSystem.CopyFile(radminfile, TextBox22.Text & "\AdminProfile\" & TextBox20.Text & "\" & "radmin.ltx" & ".profile")

@@ -13,7 +13,7 @@ Partial Public Class Form1
     Friend WithEvents TrackBar7 As System.Windows.Forms.TrackBar
 
     Public Sub listFileStart()
-        Dim rs, AllNames, pstr As Object
+        Dim rs, AllNames, listed As Object
         Dim entry As Object
         Dim i, z As Object
         If Not My.Computer.FileSystem.DirectoryExists(TextBox6.Text) Then
@@ -29,15 +29,15 @@ Partial Public Class Form1
             Exit Sub
         End If
         For i = 0 To rs - 1
-            pstr = 0
+            listed = 0
             For z = 0 To ListBox1.Items.Count - 1
                 AllNames = My.Computer.FileSystem.GetFiles(TextBox6.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")(i)
                 entry = My.Computer.FileSystem.GetName(AllNames)
                 If ListBox1.Items(z) = entry Then
-                    pstr = 1
+                    listed = 1
                 End If
             Next
-            If pstr = 0 Then
+            If listed = 0 Then
                 AllNames = My.Computer.FileSystem.GetFiles(TextBox6.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")(i)
                 entry = My.Computer.FileSystem.GetName(AllNames)
                 ListBox1.Items.Add(entry)

@@ -34,7 +34,7 @@ Partial Public Class Form1
 
         On Error Resume Next
 
-        Dim strs, strs2, Path As String
+        Dim allFolder, dayFolder, Path As String
 
         ' Files are deleted through FileIO.FileSystem: Mono's My.Computer.FileSystem.DeleteFile with
         ' these options looks for a folder of that name instead.
@@ -72,17 +72,17 @@ Partial Public Class Form1
                         Next
                     Else
 
-                        strs = TextBox22.Text & "\screenshotsAll"
+                        allFolder = TextBox22.Text & "\screenshotsAll"
                         ' The folder name is today's date in the current culture's format. Files
                         ' with the same name already there are overwritten.
-                        strs2 = TextBox22.Text & "\screenshotsAll\" & Today
+                        dayFolder = TextBox22.Text & "\screenshotsAll\" & Today
 
-                        If My.Computer.FileSystem.DirectoryExists(strs) = False Then My.Computer.FileSystem.CreateDirectory(strs)
+                        If My.Computer.FileSystem.DirectoryExists(allFolder) = False Then My.Computer.FileSystem.CreateDirectory(allFolder)
 
-                        If My.Computer.FileSystem.DirectoryExists(strs2) = False Then My.Computer.FileSystem.CreateDirectory(strs2)
+                        If My.Computer.FileSystem.DirectoryExists(dayFolder) = False Then My.Computer.FileSystem.CreateDirectory(dayFolder)
 
                         For Each foundFile As String In My.Computer.FileSystem.GetFiles(Path, FileIO.SearchOption.SearchAllSubDirectories, New String() {"*.jpg"})
-                            My.Computer.FileSystem.MoveFile(foundFile, strs2 & "\" & My.Computer.FileSystem.GetName(foundFile), True)
+                            My.Computer.FileSystem.MoveFile(foundFile, dayFolder & "\" & My.Computer.FileSystem.GetName(foundFile), True)
                         Next
 
                     End If

@@ -111,7 +111,7 @@ Public Class Form7
                 ' x0, y0 and x1 are the first, second and last comma-separated numbers of the
                 ' target position. x, y and y1 are the same for the player. Val stops at the first
                 ' comma, so Val of the whole string gives the first number.
-                Dim x0, x, x1, y0, y, y1, xx1, yy1, xxx, R
+                Dim x0, x, x1, y0, y, y1, dx, dy, dz, R
                 x0 = Val(Mid(targetCoords, 1, Len(targetCoords)))
                 y0 = Val(Mid(targetCoords, InStr(targetCoords, ",") + 1, Len(targetCoords)))
                 x1 = Val(StrReverse(Mid(StrReverse(targetCoords), 1, InStr(StrReverse(targetCoords), ",") - 1)))
@@ -119,16 +119,16 @@ Public Class Form7
                 y = Val(Mid(playerCoords, InStr(playerCoords, ",") + 1, Len(playerCoords)))
                 y1 = Val(StrReverse(Mid(StrReverse(playerCoords), 1, InStr(StrReverse(playerCoords), ",") - 1)))
 
-                xx1 = x0 - x
-                yy1 = y0 - y
-                xxx = x1 - y1
+                dx = x0 - x
+                dy = y0 - y
+                dz = x1 - y1
                 ' Squaring below makes the sign of each difference irrelevant.
-                If xx1 <= 0 Then xx1 = +xx1
-                If yy1 <= 0 Then yy1 = +yy1
-                If xxx <= 0 Then xxx = +xxx
+                If dx <= 0 Then dx = +dx
+                If dy <= 0 Then dy = +dy
+                If dz <= 0 Then dz = +dz
                 ' Straight-line distance. For example, target "10, 0, 5" and player "7, 4, 5" give
                 ' a distance of 5.
-                R = ((xx1 ^ 2 + yy1 ^ 2 + xxx ^ 2) ^ (0.5))
+                R = ((dx ^ 2 + dy ^ 2 + dz ^ 2) ^ (0.5))
                 ListBox1.Items.Add("На дистанции" + Str(CSng(R)) + " Метра")
             End If
             If CheckBox1.Checked = True Then
@@ -146,21 +146,21 @@ Public Class Form7
 
         ListBox2.Items.Clear()
         FileOpen(20, FileDamp, OpenMode.Input)
-        Dim NameOfLine1, NameOfLine2, NumVictim
+        Dim NameOfLine1, NameOfLine2, PlayerNo
         While EOF(20) = False
             NameOfLine2 = LineInput(20)
             NameOfLine1 = LCase(NameOfLine2)
             If InStr(NameOfLine1, "[wpn_usage_player_") <> 0 And InStr(NameOfLine1, "_wpn") = 0 Then
                 ' "[wpn_usage_player_" is 18 characters, so the number starts at position 19. Val
                 ' stops at "]", so "5]" gives 5. Up to three digits are read.
-                NumVictim = Val(Mid(NameOfLine1, 19, 3))
+                PlayerNo = Val(Mid(NameOfLine1, 19, 3))
 
                 ' The name is taken from the 16th line after the header.
                 For wid As Integer = 1 To 16
                     NameOfLine2 = LineInput(20)
                     NameOfLine1 = LCase(NameOfLine2)
                 Next
-                ListBox2.Items.Add(LTrim(Str(NumVictim)) + ":" + LTrim(RTrim(Mid(NameOfLine2, InStr(NameOfLine2, "=") + 2, Len(NameOfLine2)))))
+                ListBox2.Items.Add(LTrim(Str(PlayerNo)) + ":" + LTrim(RTrim(Mid(NameOfLine2, InStr(NameOfLine2, "=") + 2, Len(NameOfLine2)))))
                 NameOfLine2 = LineInput(20)
                 NameOfLine1 = LCase(NameOfLine2)
             End If
@@ -330,7 +330,7 @@ Public Class Form7
         FileOpen(20, FileDamp, OpenMode.Input)
         Dim NameOfLine1, NameOfLine2, ValueOfLine2
         Dim uron = 0
-        Dim zi = 0
+        Dim lastHit = 0
         ' section is 1 inside this player's weapon sections, 2 inside this player's own section,
         ' and 0 elsewhere. Each header kind first resets it to 0 and then sets it if the number
         ' matches. The trailing "_wpn" and "]" keep player 1 from matching player 12.
@@ -454,13 +454,13 @@ Public Class Form7
                             If InStr(i, "dwhitsscored") <> 0 Then
                                 ' A count of 3 gives the last index 2. A count of 0 gives -1, and
                                 ' doload then shows no hits.
-                                zi = Val(Mid(NameOfLine1, InStr(NameOfLine1, "=") + 2, Len(NameOfLine1))) - 1
+                                lastHit = Val(Mid(NameOfLine1, InStr(NameOfLine1, "=") + 2, Len(NameOfLine1))) - 1
                             End If
                             ValueOfLine2 = LTrim(RTrim(Mid(NameOfLine2, InStr(NameOfLine2, "=") + 2, Len(NameOfLine2))))
                             ' doload only sees the hit rows and the count read before this
                             ' wpn_name line.
                             If InStr(i, "wpn_name") <> 0 Then
-                                doload(zi, ValueOfLine2)
+                                doload(lastHit, ValueOfLine2)
                             End If
                         End If
                     End If
