@@ -1,4 +1,4 @@
-''' <summary>Launch options on page 0 and the launch line they build (issue: Form1's missing members).</summary>
+''' <summary>Launch options on page 0 and the launch line they build.</summary>
 Public Class LaunchTests
     <Fact>
     Sub EachOptionChangesItsKey()

@@ -1,4 +1,4 @@
-''' <summary>The server and the game, run as the stand-ins of stubs/ (issue: stand-ins for the game's programs).</summary>
+''' <summary>The server and the game, run as the stand-ins of stubs/.</summary>
 Public Class ServerTests
     Private Shared Function Running(path As String) As Process()
         Return Process.GetProcesses().Where(Function(p)
