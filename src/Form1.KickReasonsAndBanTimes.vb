@@ -175,7 +175,6 @@ check:  one = mapip
                 digits = digits + GetChar(b, pos)
             End If
         Next
-        digits = 0
         For i = 1 To BanTimeCount
             ' Minutes are split using 30-day months and 12-month years. E.g. 1500 gives 0 years, 0
             ' months, 1 day, 1 hour, 0 minutes. Years wrap at 199.
